@@ -10,7 +10,7 @@ Public Class FrmAnamenu
 
     Private Baglanti As New SqlClient.SqlConnection
     Private Msg As ObredexCommon.Obredex.Editors.Messages = New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
-    Public TfondbContext As New System.Data.SqlClient.SqlConnection("Data Source=192.168.100.16;Initial Catalog=ETA_TFONMAKINE_2024;Persist Security Info=True;User ID=sa;Password=<password>")
+    Public TfondbContext As New System.Data.SqlClient.SqlConnection(My.Settings.TfondbConnectionString)
 
 
     Public Sub New()

@@ -17,5 +17,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=ETA_TFONMAKINE_2024;Persist Security Info=True;User ID=sa;Password=<password>")>  _
+        Public ReadOnly Property TfondbConnectionString() As String
+            Get
+                Return CType(Me("TfondbConnectionString"),String)
+            End Get
+        End Property
     End Class
 End Namespace
