@@ -309,7 +309,7 @@ Partial Public Class FrmAktivite
                 ' Each ";"-separated code is looked up on its own. Parts are not trimmed, so a
                 ' blank part or one with spaces fails the lookup and shows the not-registered
                 ' message.
-                For Each str In txtilgili.Text.Split(";")
+                For Each str As String In txtilgili.Text.Split(";")
                     CMD.CommandText = "SELECT KULKOD FROM " & MasterName & "..TKULDETAY WITH(NOLOCK) WHERE KULKOD=@KulKod"
                     ' The same command is reused on every pass, so the previous @KulKod must be
                     ' removed before it is added again.
@@ -450,6 +450,205 @@ Partial Public Class FrmAktivite
 
     End Sub
 
+    ' The WHERE of one activity and of its involved persons, by the key (modul, refno, kod, sirano).
+    Private Const AktAnahtar As String = " WHERE TEKAKTMODUL=@Modul AND TEKAKTREFNO=@RefNo AND TEKAKTKOD=@Kod AND TEKAKTSIRANO=@SiraNo"
+    Private Const IlgAnahtar As String = " WHERE TEKAKTILGMODUL=@Modul AND TEKAKTILGREFNO=@RefNo AND TEKAKTILGKOD=@Kod AND TEKAKTILGSIRANO=@SiraNo"
+
+    ''' <summary>
+    ''' A command on Baglanti carrying the form's key and the given sirano as @Modul, @RefNo, @Kod
+    ''' and @SiraNo.
+    ''' </summary>
+    Private Function AktiviteKomut(sql As String, sirano As Integer) As SqlCommand
+        Dim cmd As New SqlCommand(sql, Baglanti)
+        cmd.Parameters.AddWithValue("@Modul", modul)
+        cmd.Parameters.AddWithValue("@RefNo", teklifrefno)
+        cmd.Parameters.AddWithValue("@Kod", If(Kod, ""))
+        cmd.Parameters.AddWithValue("@SiraNo", sirano)
+        Return cmd
+    End Function
+
+    ''' <summary>
+    ''' Empties the form for a new activity of the current key; the current user is its first
+    ''' involved person.
+    ''' </summary>
+    Public Sub Yeni_teklifduz_activite()
+        Try
+            txtsirano.Text = ""
+            txteskiaktivite.Text = ""
+            txtaktivetar.EditValue = Now
+            txtAktiviteTipi.EditValue = ""
+            txtaktivitenot.Text = ""
+            chkhatirlat.IsOn = False
+            txthattar.EditValue = Nothing
+            txthatnot.Text = ""
+            chktamam.Checked = False
+            txtiptalnedeni.EditValue = Nothing
+            chkfireli.Visible = False
+            chkfiresiz.Visible = False
+            ' Sil, Tamamlandı (also after a "Kazanıldı" lock) and Kopyala follow the old-activity
+            ' field, even when it was already blank.
+            txteskiaktivite_EditValueChanged(txteskiaktivite, EventArgs.Empty)
+            txtekleyen.Text = KulKod
+            txtguncelleyen.Text = ""
+            txtguncellemetar.Text = ""
+            Dim ilgililer As New DataTable
+            ilgililer.Columns.Add("TEKAKTILGSATKOD")
+            ilgililer.Rows.Add(KulKod)
+            GridControl1.DataSource = ilgililer
+            ShowActivityEntry()
+            Bekle = False
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Kanban's form: the activity of this form's module.
+    ''' </summary>
+    Public Sub Eski_teklifduz_activite(frefno As Integer, fsirano As Integer, fkod As String)
+        Eski_teklifduz_activite(modul, frefno, fsirano, fkod)
+    End Sub
+
+    ''' <summary>
+    ''' Loads a saved activity and its involved persons into the form.
+    ''' </summary>
+    Public Sub Eski_teklifduz_activite(fmodul As Integer, frefno As Integer, fsirano As Integer, fkod As String)
+        Try
+            modul = fmodul
+            teklifrefno = frefno
+            Kod = fkod
+            Dim r As DataRow = DataFill.Datatable(AktiviteKomut("SELECT * FROM TEKAKT" & AktAnahtar, fsirano)).Rows(0)
+            txtaktivetar.EditValue = r("TEKAKTTAR")
+            ' The type first: it shows the loss reason, which is set after it.
+            txtAktiviteTipi.EditValue = r("TEKAKTDURUMU").ToString.Trim
+            txtiptalnedeni.EditValue = If(IsDBNull(r("TEKAKTIPTLNDID")), Nothing, r("TEKAKTIPTLNDID"))
+            txtaktivitenot.Text = r("TEKAKTNOT").ToString
+            chkhatirlat.IsOn = True.Equals(r("TEKAKTHATIRLAT"))
+            ' 1900-01-01 is how an empty reminder date is stored.
+            txthattar.EditValue = If(IsDate(r("TEKAKTHATTAR")) AndAlso CDate(r("TEKAKTHATTAR")).Year > 1900, r("TEKAKTHATTAR"), Nothing)
+            txthatnot.Text = r("TEKAKTHATNOT").ToString
+            chktamam.Checked = True.Equals(r("TEKAKTTAMAM"))
+            txtekleyen.Text = r("TEKAKTEKLEYEN").ToString.Trim
+            txtguncelleyen.Text = r("TEKAKTGUNCELLEYEN").ToString.Trim
+            txtguncellemetar.Text = r("TEKAKTGUNCELLEMETAR").ToString
+            GridControl1.DataSource = New Services.AktiviteService(Command.Connection.ConnectionString).IlgilileriGetirAsync(If(Kod, ""), teklifrefno, fsirano, modul).Result
+            AktiviteNoGoster(fsirano)
+            ShowActivityEntry()
+            Bekle = False
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the number of the activity on screen, marks it as an existing one and points the
+    ''' documents tab at its own folder (after txtsirano, whose change clears the path).
+    ''' </summary>
+    Private Sub AktiviteNoGoster(sirano As Integer)
+        txtsirano.Text = sirano
+        txteskiaktivite.Text = sirano
+        SetActivityDocumentPath(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Aktivite", modul & "_" & teklifrefno & "_" & Kod & "_" & sirano))
+    End Sub
+
+    ''' <summary>
+    ''' Kaydet (F2) and Kaydet-Yeni (Shift+F2): inserts (blank txtsirano) or updates the activity,
+    ''' replaces its involved persons, sends each of them a notice and, for a won quote, turns the
+    ''' quote into a sales order.
+    ''' </summary>
+    Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick, BarButtonItem6.ItemClick
+        Try
+            Dim tip As String = (txtAktiviteTipi.EditValue & "").Trim
+            Dim uyari As String = If(tip = "", "Lütfen Aktivite Tipini Seçiniz ...",
+                If(tip = "Kaybedildi" AndAlso txtiptalnedeni.EditValue & "" = "", "Lütfen Kaybedilme Nedenini Seçiniz ...",
+                If(chkfireli.Visible AndAlso Not chkfireli.Checked AndAlso Not chkfiresiz.Checked, "Lütfen Fireli veya Firesiz Tutarı Seçiniz ...", "")))
+            If uyari <> "" Then
+                Msg.Mesaj(uyari, True)
+                Exit Sub
+            End If
+            ' The fire options are shown only for a won quote.
+            Dim kazanildi As Boolean = tip = "Kazanıldı" AndAlso chkfireli.Visible
+            Dim yeni As Boolean = txtsirano.Text.Trim = ""
+
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Baglanti.Open()
+            Dim sirano As Integer = If(yeni, CInt(AktiviteKomut("SELECT ISNULL(MAX(TEKAKTSIRANO),0)+1 FROM TEKAKT WHERE TEKAKTMODUL=@Modul AND TEKAKTREFNO=@RefNo AND TEKAKTKOD=@Kod", 0).ExecuteScalar()), CInt(txtsirano.Text.Trim))
+            Dim cmd As SqlCommand = AktiviteKomut(If(yeni,
+                "INSERT INTO TEKAKT(TEKAKTMODUL,TEKAKTREFNO,TEKAKTKOD,TEKAKTSIRANO,TEKAKTTAR,TEKAKTDURUMU,TEKAKTNOT,TEKAKTHATIRLAT,TEKAKTHATTAR,TEKAKTHATNOT,TEKAKTIPTLNDID,TEKAKTTAMAM,TEKAKTEKLEYEN,TEKAKTEKLEMETAR,TEKAKTGUNCELLEYEN,TEKAKTGUNCELLEMETAR)" &
+                " VALUES(@Modul,@RefNo,@Kod,@SiraNo,@Tar,@Durum,@Not,@Hatirlat,@HatTar,@HatNot,@Iptal,0,@KulKod,@Simdi,@KulKod,@Simdi)",
+                "UPDATE TEKAKT SET TEKAKTTAR=@Tar,TEKAKTDURUMU=@Durum,TEKAKTNOT=@Not,TEKAKTHATIRLAT=@Hatirlat,TEKAKTHATTAR=@HatTar,TEKAKTHATNOT=@HatNot,TEKAKTIPTLNDID=@Iptal," &
+                "TEKAKTGUNCELLEYEN=@KulKod,TEKAKTGUNCELLEMETAR=@Simdi" & AktAnahtar), sirano)
+            cmd.Parameters.AddWithValue("@Tar", If(txtaktivetar.EditValue, Now))
+            cmd.Parameters.AddWithValue("@Durum", tip)
+            cmd.Parameters.AddWithValue("@Not", txtaktivitenot.Text)
+            cmd.Parameters.AddWithValue("@Hatirlat", chkhatirlat.IsOn)
+            cmd.Parameters.AddWithValue("@HatTar", If(chkhatirlat.IsOn AndAlso IsDate(txthattar.EditValue), CDate(txthattar.EditValue), New Date(1900, 1, 1)))
+            cmd.Parameters.AddWithValue("@HatNot", txthatnot.Text)
+            cmd.Parameters.AddWithValue("@Iptal", If(txtiptalnedeni.EditValue, DBNull.Value))
+            cmd.Parameters.AddWithValue("@KulKod", If(KulKod, ""))
+            cmd.Parameters.AddWithValue("@Simdi", Now)
+            cmd.ExecuteNonQuery()
+
+            cmd.CommandText = "DELETE FROM TEKAKTILG" & IlgAnahtar
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO TEKAKTILG(TEKAKTILGMODUL,TEKAKTILGREFNO,TEKAKTILGKOD,TEKAKTILGSIRANO,TEKAKTILGSATKOD) VALUES(@Modul,@RefNo,@Kod,@SiraNo,@SatKod)"
+            cmd.Parameters.AddWithValue("@SatKod", "")
+            Dim ilgililer As New List(Of String)
+            For i As Integer = 0 To GridView1.DataRowCount - 1
+                ilgililer.Add(GridView1.GetRowCellValue(i, "TEKAKTILGSATKOD").ToString.Trim)
+                cmd.Parameters("@SatKod").Value = ilgililer(i)
+                cmd.ExecuteNonQuery()
+            Next
+            If kazanildi Then
+                cmd.CommandText = "UPDATE TEKFIS SET TEKFISFIYTIP=@FiyTip WHERE TEKFISREFNO=@RefNo"
+                cmd.Parameters.AddWithValue("@FiyTip", If(chkfiresiz.Checked, "Firesiz", "Fireli"))
+                cmd.ExecuteNonQuery()
+            End If
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+
+            For Each ilgili As String In ilgililer
+                Mesaj_yaz(teklifrefno, If(Kod, ""), sirano, modul, ilgili, If(chktamam.Checked, 1, 0), KulKod)
+            Next
+            If kazanildi Then siparis_acma_kayit(teklifrefno)
+            AktiviteNoGoster(sirano)
+            getir()
+            Bekle = False
+            Msg.Mesaj(Msg.Saved, False)
+            If e.Item Is BarButtonItem6 Then Yeni_teklifduz_activite()
+        Catch ex As Exception
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
+        Try
+            If txtsirano.Text.Trim = "" Then Exit Sub
+            ' FrmAktiviteTamam checks that the user is involved and writes the completion.
+            Dim frm As New FrmAktiviteTamam(teklifrefno, If(Kod, ""), modul, CInt(txtsirano.Text.Trim))
+            If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                chktamam.Checked = True
+                getir()
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem9_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem9.ItemClick
+        Try
+            If txtsirano.Text.Trim = "" OrElse Msg.Sor(Msg.AskDelete, True) <> Windows.Forms.DialogResult.OK Then Exit Sub
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Baglanti.Open()
+            AktiviteKomut("DELETE FROM TEKAKTILG" & IlgAnahtar & "; DELETE FROM TEKAKT" & AktAnahtar, CInt(txtsirano.Text.Trim)).ExecuteNonQuery()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Yeni_teklifduz_activite()
+            getir()
+        Catch ex As Exception
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Private Sub txthattar_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txthattar.ButtonClick
         Try
 
@@ -498,4 +697,31 @@ Partial Public Class FrmAktivite
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' The loss reason and its button show with the "Kaybedildi" type. The reason is cleared only
+    ''' when the type changes, not when its page is merely hidden.
+    ''' </summary>
+    Private Sub txtiptalnedeni_VisibleChanged(sender As Object, e As EventArgs) Handles txtiptalnedeni.VisibleChanged
+        Try
+            btnac.Visible = txtiptalnedeni.Visible
+            If txtiptalnedeni.Visible Then
+                txtiptalnedeni.Properties.DataSource = DataFill.Datatable(New SqlCommand("SELECT TEKIPTLNDID,TEKIPTLNDBASLIK FROM TEKIPTLND ORDER BY TEKIPTLNDBASLIK", Baglanti))
+                txtiptalnedeni.Properties.ValueMember = "TEKIPTLNDID"
+                txtiptalnedeni.Properties.DisplayMember = "TEKIPTLNDBASLIK"
+            ElseIf (txtAktiviteTipi.EditValue & "").Trim <> "Kaybedildi" Then
+                txtiptalnedeni.EditValue = Nothing
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnac_Click(sender As Object, e As EventArgs) Handles btnac.Click
+        Try
+            txtiptalnedeni.ShowPopup()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
 End Class

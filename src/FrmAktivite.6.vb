@@ -364,6 +364,15 @@ Partial Public Class FrmAktivite
         End Try
     End Sub
 
+    Private Sub FrmAktivite_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            ' Unsaved input: the form stays open unless the user confirms.
+            If Bekle AndAlso Msg.Sor(Msg.AskClose, True) <> DialogResult.OK Then e.Cancel = True
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Public Sub EkipList()
         Try
             If Baglanti.State = ConnectionState.Open Then Baglanti.Close()

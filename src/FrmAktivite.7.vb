@@ -114,6 +114,29 @@ Partial Public Class FrmAktivite
 
     End Sub
 
+    Private Sub txtsirano_EditValueChanged(sender As Object, e As EventArgs) Handles txtsirano.EditValueChanged
+        Try
+            txtkayitno.Caption = "Kayıt No : " & txtsirano.Text.Trim
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sil, Tamamlandı and Kopyala work only on an existing activity; Tamamlandı stays off for a
+    ''' "Kazanıldı" one.
+    ''' </summary>
+    Private Sub txteskiaktivite_EditValueChanged(sender As Object, e As EventArgs) Handles txteskiaktivite.EditValueChanged, txteskiaktivite.TextChanged
+        Try
+            Dim eski As Boolean = txteskiaktivite.Text.Trim <> ""
+            BarButtonItem9.Enabled = eski
+            BarButtonItem8.Enabled = eski AndAlso (txtAktiviteTipi.EditValue & "").Trim <> "Kazanıldı"
+            btnKopyala.Enabled = eski
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Clears the fields that identify the saved activity and keeps the rest, so the next save
     ''' creates a copy.
@@ -169,4 +192,28 @@ Partial Public Class FrmAktivite
     End Sub
 
 
+
+    ''' <summary>
+    ''' Opens the card behind the title: the quote, the customer or lead card, or the stock card.
+    ''' </summary>
+    Private Sub txtcarunvan_DoubleClick(sender As Object, e As EventArgs) Handles txtcarunvan.DoubleClick
+        Try
+            Select Case modul
+                Case 101, 125
+                    Dim teklif As New ObredexTeklif.FrmTeklif
+                    teklif.Eski(teklifrefno)
+                    teklif.Show()
+                Case 1003
+                    Dim teklif As New ObredexMacTeklif.FrmTeklif
+                    teklif.Eski(teklifrefno)
+                    teklif.Show()
+                Case 2, 43
+                    Call New FrmCarKart(Kod, modul).Show()
+                Case 1
+                    Call New FrmStkKart(Kod).Show()
+            End Select
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
 End Class

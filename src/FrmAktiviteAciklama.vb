@@ -148,10 +148,8 @@ Public Class FrmAktiviteAciklama
         Try
             ' Asks only when the memo changed since the last load, clear or save.
             If Bekle Then
-                If Msg.Sor(Msg.AskClose, True) = DialogResult.OK Then
-                    Me.Close()
-                Else
-                    Exit Sub
+                If Msg.Sor(Msg.AskClose, True) <> DialogResult.OK Then
+                    e.Cancel = True
                 End If
             End If
         Catch ex As Exception

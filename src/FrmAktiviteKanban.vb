@@ -5,7 +5,7 @@ Imports ObredexCariForms
 Imports ObredexCommon.Islemler
 Imports ZalmeRix.Helpers
 Imports Timer = System.Timers.Timer
-Imports ElapsedEventHandler = System.Timers.ElapsedEventHandler
+'Imports ElapsedEventHandler = System.Timers.ElapsedEventHandler
 Imports ElapsedEventArgs = System.Timers.ElapsedEventArgs
 Imports ZalmeRix.Services
 
@@ -92,7 +92,11 @@ Public Class FrmAktiviteKanban
             Dim temsilci = If(KulInfo.KULACIKLAMA1 = "1", "%", KulKod)
 
             ' SelectedIndex 0 is "Ekleme Tarihi", so True means filtering on the update date.
-            GridControl1.DataSource = Await AktiviteVerisi.KanbanGetirAsync(CBool(RadioGroup1.EditValue), CDate(txtIlkTar.EditValue), CDate(txtSonTar.EditValue), txtTarihSekli.SelectedIndex <> 0, temsilci, MasterName)
+            ' "Tümü" (value TEKAKTTAMAM) lists the pending ones, then the completed ones.
+            Dim tumu As Boolean = RadioGroup1.EditValue.ToString = "TEKAKTTAMAM"
+            Dim liste = Await AktiviteVerisi.KanbanGetirAsync(Not tumu AndAlso CBool(RadioGroup1.EditValue), CDate(txtIlkTar.EditValue), CDate(txtSonTar.EditValue), txtTarihSekli.SelectedIndex <> 0, temsilci, MasterName)
+            If tumu Then liste.Merge(Await AktiviteVerisi.KanbanGetirAsync(True, CDate(txtIlkTar.EditValue), CDate(txtSonTar.EditValue), txtTarihSekli.SelectedIndex <> 0, temsilci, MasterName))
+            GridControl1.DataSource = liste
         Catch ex As Exception
             Msg.Hata(ex)
         Finally

@@ -14,7 +14,7 @@ Partial Public Class FrmAktivitePano
     ''' Shared by all instances and keyed by activity type description, so each type's image is
     ''' fetched once per process; values are raw image bytes decoded at draw time.
     ''' </summary>
-    Private Shared AktiviteTipResimleri As Dictionary(Of String, Byte())
+    Private Shared AktiviteTipResimleri As New Dictionary(Of String, Byte())
 
     ''' <summary>
     ''' Fills the message and note memos and reloads the description and follow-up list for the
@@ -286,7 +286,7 @@ Partial Public Class FrmAktivitePano
                 Dim fmx As New FrmAktiviteAciklama(tekkod, tekrefno, tekModul, Sirano)
                 fmx.yeni()
                 If fmx.ShowDialog() = DialogResult.OK Then
-                    Me.UserAktiviteList1.Getir(tekrefno, Sirano, tekkod, tekModul)
+                    ListAciklama(tekkod, tekrefno, Sirano, tekModul)
                 End If
             End If
         Catch ex As Exception

@@ -32,6 +32,8 @@ Partial Class FrmAnamenu
         Me.SimpleButton7 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton8 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton9 = New DevExpress.XtraEditors.SimpleButton()
+        Me.SimpleButton10 = New DevExpress.XtraEditors.SimpleButton()
+        Me.SimpleButton11 = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'SimpleButton1
@@ -106,11 +108,29 @@ Partial Class FrmAnamenu
         Me.SimpleButton9.TabIndex = 0
         Me.SimpleButton9.Text = "Yeni Stok Aktivite"
         '
+        'SimpleButton10
+        '
+        Me.SimpleButton10.Location = New System.Drawing.Point(298, 96)
+        Me.SimpleButton10.Name = "SimpleButton10"
+        Me.SimpleButton10.Size = New System.Drawing.Size(136, 37)
+        Me.SimpleButton10.TabIndex = 6
+        Me.SimpleButton10.Text = "Aktivite Tipi Tanım"
+        '
+        'SimpleButton11
+        '
+        Me.SimpleButton11.Location = New System.Drawing.Point(298, 139)
+        Me.SimpleButton11.Name = "SimpleButton11"
+        Me.SimpleButton11.Size = New System.Drawing.Size(136, 37)
+        Me.SimpleButton11.TabIndex = 7
+        Me.SimpleButton11.Text = "Giriş / Çıkış Listesi"
+        '
         'FrmAnamenu
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 450)
+        Me.Controls.Add(Me.SimpleButton11)
+        Me.Controls.Add(Me.SimpleButton10)
         Me.Controls.Add(Me.SimpleButton8)
         Me.Controls.Add(Me.SimpleButton7)
         Me.Controls.Add(Me.SimpleButton6)
@@ -135,4 +155,6 @@ Partial Class FrmAnamenu
     Friend WithEvents SimpleButton7 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SimpleButton8 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SimpleButton9 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton10 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton11 As DevExpress.XtraEditors.SimpleButton
 End Class

@@ -167,4 +167,24 @@ Public Class FrmAnamenu
         End Try
 
     End Sub
+
+    Private Sub SimpleButton10_Click(sender As Object, e As EventArgs) Handles SimpleButton10.Click
+        Try
+            Dim frmTip As New FrmTanAktiviteTip
+            frmTip.ShowDialog()
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub SimpleButton11_Click(sender As Object, e As EventArgs) Handles SimpleButton11.Click
+        Try
+            Dim frmGirisCikis As New FrmListKullaniciGirisCikis
+            frmGirisCikis.ShowDialog()
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
 End Class

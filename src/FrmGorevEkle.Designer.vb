@@ -699,11 +699,11 @@ Partial Class FrmGorevEkle
         '
         Me.GridColumn1.Caption = "İlgili Kişi"
         Me.GridColumn1.ColumnEdit = Me.RepositoryItemLookUpEdit1
-        Me.GridColumn1.FieldName = "TEKAKTILGSATKOD"
+        Me.GridColumn1.FieldName = "ILGILI"
         Me.GridColumn1.ImageOptions.Image = CType(resources.GetObject("GridColumn1.ImageOptions.Image"), System.Drawing.Image)
         Me.GridColumn1.Name = "GridColumn1"
         Me.GridColumn1.OptionsColumn.AllowEdit = False
-        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "TEKAKTILGSATKOD", "{0:n0} İlgili")})
+        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "ILGILI", "{0:n0} İlgili")})
         Me.GridColumn1.Visible = True
         Me.GridColumn1.VisibleIndex = 0
         Me.GridColumn1.Width = 305

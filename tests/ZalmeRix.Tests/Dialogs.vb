@@ -1,0 +1,51 @@
+Imports System.Reflection
+
+''' <summary>
+''' Test helper: runs a step of the program and answers each modal window (a message box or another
+''' form shown with ShowDialog) that opens while it runs, the way a person would.
+''' </summary>
+Public Class Dialogs
+    ''' <summary>Texts of the message boxes that were answered, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Forms (other than message boxes) that were shown modally, in order.</summary>
+    Public ReadOnly Forms As New List(Of Form)
+
+    ''' <summary>Answer given to message boxes (OK answers Sor with yes).</summary>
+    Public Property MessageAnswer As DialogResult = DialogResult.OK
+    ''' <summary>Called for each other modal form; it may fill it in and must close it (DialogResult).</summary>
+    Public Property FormAnswer As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+
+    Public Shared Function Run(action As Action, Optional messageAnswer As DialogResult = DialogResult.OK, Optional formAnswer As Action(Of Form) = Nothing) As Dialogs
+        Dim d As New Dialogs With {.MessageAnswer = messageAnswer}
+        If formAnswer IsNot Nothing Then d.FormAnswer = formAnswer
+        d.Watch(action)
+        Return d
+    End Function
+
+    Public Sub Watch(action As Action)
+        Dim handled As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not f.Modal OrElse Not f.Visible OrElse handled.Contains(f) Then Continue For
+                    handled.Add(f)
+                    Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If text IsNot Nothing Then
+                        Messages.Add(CStr(text.GetValue(f)))
+                        f.DialogResult = MessageAnswer
+                    Else
+                        Forms.Add(f)
+                        FormAnswer.Invoke(f)
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+    End Sub
+End Class
