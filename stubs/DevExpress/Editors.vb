@@ -241,7 +241,8 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnPropertiesChanged()
             Box.MaxLength = If(Properties.MaxLength > 0, Properties.MaxLength, Integer.MaxValue)
             Box.ReadOnly = Properties.ReadOnly OrElse Not TextEditable
-            If Not Properties.Appearance.BackColor.IsEmpty Then BackColor = Properties.Appearance.BackColor
+            ' WinForms boxes take no transparent colour: an unset or see-through appearance keeps the editor's own.
+            If Properties.Appearance.BackColor.A = 255 Then BackColor = Properties.Appearance.BackColor
             Box.BackColor = BackColor
             MyBase.OnPropertiesChanged()
             Invalidate()

@@ -181,7 +181,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Public Sub RestoreLayoutFromXml(path As String)
-            For Each x In XElement.Load(path).Elements("Column")
+            ' Read as a file: XElement.Load takes the text as a URI, which turns a "\" in the name into "/".
+            For Each x In XElement.Parse(IO.File.ReadAllText(path)).Elements("Column")
                 Dim c = Columns(x.@FieldName)
                 If c Is Nothing Then Continue For
                 c.Width = CInt(x.@Width)

@@ -209,7 +209,12 @@ Namespace DevExpress.Utils
         Friend Sub ApplyTo(c As Control)
             If _font IsNot Nothing Then c.Font = _font
             If Not _fore.IsEmpty Then c.ForeColor = _fore
-            If Not _back.IsEmpty Then c.BackColor = _back
+            If _back.IsEmpty Then Return
+            Try
+                c.BackColor = _back
+            Catch ex As ArgumentException
+                ' A control without see-through support (a TextBox) keeps its own colour for a transparent one.
+            End Try
         End Sub
     End Class
 

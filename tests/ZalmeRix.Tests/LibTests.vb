@@ -17,8 +17,8 @@ Public Class LibTests
 
     <Fact>
     Public Sub Pdks_GrantsOnlyTheRightTheCodeHas()
-        db.Execute("INSERT INTO ETA_MASTERTLF..TKULYETKI (YETKIKOD,YETKI) VALUES (71,@y)", "@y", CInt(Yetki.PDKS.Yoklama_Bildirim))
-        Dim kontrol As New Yetki.Controls(71, Islemler.Command)
+        db.Execute("INSERT INTO ETA_MASTERTLF..TKULYETKI (YETKIKOD,YETKI) VALUES (91,@y)", "@y", CInt(Yetki.PDKS.Yoklama_Bildirim))
+        Dim kontrol As New Yetki.Controls(91, Islemler.Command)
         Dim sonuc As Boolean = True
 
         Dim d = Dialogs.Run(Sub() sonuc = kontrol.PDKS(Yetki.PDKS.Yoklama_Ekle, True))
