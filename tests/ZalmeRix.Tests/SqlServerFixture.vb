@@ -24,6 +24,10 @@ Public Class SqlServerFixture
         End While
         _server = New TdsServer(0, _folder, Path.Combine(root, "src", "Database", "Schema.sql"))
         _server.Start()
+        ' Grid layouts the forms saved in an earlier run (LayoutPath = StartupPath\users) would be restored.
+        For Each layouts In {Path.Combine(Application.StartupPath, "users"), Application.StartupPath & "\users"}
+            If Directory.Exists(layouts) Then Directory.Delete(layouts, True)
+        Next
     End Sub
 
     Public ReadOnly Property ConnectionString As String
