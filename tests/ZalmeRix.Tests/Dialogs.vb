@@ -22,7 +22,37 @@ Public Class Dialogs
         Return d
     End Function
 
+    ' Mono's WindowsFormsSynchronizationContext posts every continuation to the thread that first created one, and
+    ' xunit runs the tests on several threads: the forms' Await continuations go to a control of the test's own thread.
+    Private NotInheritable Class TestThreadContext
+        Inherits Threading.SynchronizationContext
+        Private ReadOnly _control As New Control
+
+        Public Sub New()
+            _control.CreateControl()
+            Dim handle = _control.Handle
+        End Sub
+
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            _control.BeginInvoke(d, state)
+        End Sub
+
+        Public Overrides Sub Send(d As Threading.SendOrPostCallback, state As Object)
+            _control.Invoke(d, state)
+        End Sub
+
+        Public Overrides Function CreateCopy() As Threading.SynchronizationContext
+            Return Me
+        End Function
+    End Class
+
+    <ThreadStatic> Private Shared _context As TestThreadContext
+
     Public Sub Watch(action As Action)
+        Dim previous = Threading.SynchronizationContext.Current
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        If _context Is Nothing Then _context = New TestThreadContext
+        Threading.SynchronizationContext.SetSynchronizationContext(_context)
         Dim handled As New HashSet(Of Form)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
@@ -46,6 +76,7 @@ Public Class Dialogs
         Finally
             timer.Stop()
             timer.Dispose()
+            Threading.SynchronizationContext.SetSynchronizationContext(previous)
         End Try
     End Sub
 End Class

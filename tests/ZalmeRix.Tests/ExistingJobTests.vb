@@ -11,9 +11,6 @@ Imports ObredexCommon
 <Collection("Database")>
 Public Class ExistingJobTests
     Private ReadOnly db As SqlServerFixture
-    ' The screens that load through AktiviteService in the background (Pano, Report, Kanban) pass and fail on
-    ' alternate runs of the whole suite: the load never ends within the wait. Each passes alone; under study.
-    Private Const Unstable As String = "Background loads of Pano/Report/Kanban are unstable across whole-suite runs (see issue 10 note)."
 
     Public Sub New(fixture As SqlServerFixture)
         db = fixture
@@ -174,7 +171,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Pano_PendingListShowsTheRowsCommentsAndInvolvedPersons()
         Kullanici("T10-U2", "Ece Tan")
         Aktivite("T10-PB", 0, 1, 2, False, New Date(2031, 1, 5), "Telefon", "87520", "T10-U2")
@@ -193,7 +190,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Pano_ListeleShowsTheActivitiesCompletedInTheRange()
         Aktivite("T10-PL", 0, 1, 2, True, New Date(2031, 2, 10), "Telefon", "87520")
         Aktivite("T10-PL", 0, 2, 2, True, New Date(2031, 4, 1), "Telefon", "87520")
@@ -227,7 +224,7 @@ Public Class ExistingJobTests
                            End Sub)
     End Function
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Pano_TamamlandiCompletesForAnInvolvedUserWithAMessageOnly()
         ' A user with KULACIKLAMA1 = "1" sees every pending activity, also those he is not involved in.
         Islemler.KulInfo.KULACIKLAMA1 = "1"
@@ -247,7 +244,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Pano_DuzenleOpensTheRowInFrmAktivite()
         Ekle("CARKART", "CARKOD,CARUNVAN", "T10-PD", "Düzen Makina")
         Aktivite("T10-PD", 0, 1, 2, False, New Date(2031, 3, 6), "Telefon", "87520")
@@ -262,7 +259,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Pano_YorumYapAddsACommentThatThenShows()
         Aktivite("T10-PY", 0, 1, 2, False, New Date(2031, 3, 7), "Telefon", "87520")
         Dim p = PanoAc("T10-PY")
@@ -277,7 +274,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Kanban_UygulaListsEachStatusTheGroupRegroupsAndExcelWritesTheFile()
         Aktivite("T10-KB", 0, 1, 2, False, New Date(2031, 6, 10), "Telefon", "87520")
         Aktivite("T10-KB", 0, 2, 2, True, New Date(2031, 6, 11), "Ziyaret", "87520")
@@ -304,7 +301,7 @@ Public Class ExistingJobTests
         End Try
     End Sub
 
-    <Fact(Skip:=Unstable)>
+    <Fact>
     Public Sub Report_ListsTheActivitiesAddedInTheRangeWithTheCustomerName()
         Ekle("CARKART", "CARKOD,CARUNVAN", "T10-RP", "Rapor Tekstil")
         Aktivite("T10-RP", 0, 1, 2, False, New Date(2031, 8, 4), "Telefon", "87520")
