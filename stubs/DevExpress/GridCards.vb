@@ -72,7 +72,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>A fitted card spans the flow's width and grows downwards.</summary>
         Private Sub FitWidth(card As Label)
             Dim w = Math.Max(120, ClientSize.Width - 30)
-            card.MinimumSize = New Size(w, 0)
+            ' The height is measured too: Mono's auto-sized Label keeps to one line.
+            Dim h = TextRenderer.MeasureText(card.Text, card.Font, New Size(w - card.Padding.Horizontal, 0), TextFormatFlags.WordBreak).Height
+            card.MinimumSize = New Size(w, h + card.Padding.Vertical + 2)
             card.MaximumSize = New Size(w, 0)
         End Sub
     End Class
