@@ -176,14 +176,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>Writes each column's FieldName, Width, VisibleIndex, Visible and SortOrder as XML.</summary>
         Public Sub SaveLayoutToXml(path As String)
             Call New XElement("GridLayout", Columns.Select(Function(c) New XElement("Column",
-                New XAttribute("FieldName", c.FieldName), New XAttribute("Width", c.Width), New XAttribute("VisibleIndex", c.VisibleIndex),
+                New XAttribute("Name", c.Name), New XAttribute("FieldName", c.FieldName), New XAttribute("Width", c.Width), New XAttribute("VisibleIndex", c.VisibleIndex),
                 New XAttribute("Visible", c.Visible), New XAttribute("SortOrder", c.SortOrder)))).Save(path)
         End Sub
 
         Public Sub RestoreLayoutFromXml(path As String)
             ' Read as a file: XElement.Load takes the text as a URI, which turns a "\" in the name into "/".
             For Each x In XElement.Parse(IO.File.ReadAllText(path)).Elements("Column")
-                Dim c = Columns(x.@FieldName)
+                ' By name: two columns may show the same field.
+                Dim c = If(x.@Name <> "", Columns.Cast(Of GridColumn).FirstOrDefault(Function(k) k.Name = x.@Name), Columns(x.@FieldName))
                 If c Is Nothing Then Continue For
                 c.Width = CInt(x.@Width)
                 c.VisibleIndex = If(CBool(x.@Visible), CInt(x.@VisibleIndex), -1)
