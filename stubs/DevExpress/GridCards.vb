@@ -32,6 +32,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Sub AddCard(parent As Control, handle As Integer, text As String, size As Size)
             Dim card As New Label With {.Text = text, .Tag = handle, .BorderStyle = BorderStyle.FixedSingle,
                 .Padding = New Padding(6), .Margin = New Padding(4), .BackColor = SystemColors.Control, .UseMnemonic = False}
+            ' Added first, so a fitted card is measured in the font it takes from its parent.
+            parent.Controls.Add(card)
             If size.IsEmpty Then
                 card.AutoSize = True
                 FitWidth(card)
@@ -43,7 +45,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                                              _view.FocusedRowHandle = handle
                                              _view.GridControl?.ForwardDoubleClick()
                                          End Sub
-            parent.Controls.Add(card)
         End Sub
 
         ''' <summary>Marks the card of the focused row.</summary>
