@@ -173,7 +173,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        ''' <summary>Writes each column's FieldName, Width, VisibleIndex, Visible and SortOrder as XML.</summary>
+        ''' <summary>Writes each column's Name, FieldName, Width, VisibleIndex, Visible and SortOrder as XML.</summary>
         Public Sub SaveLayoutToXml(path As String)
             Call New XElement("GridLayout", Columns.Select(Function(c) New XElement("Column",
                 New XAttribute("Name", c.Name), New XAttribute("FieldName", c.FieldName), New XAttribute("Width", c.Width), New XAttribute("VisibleIndex", c.VisibleIndex),

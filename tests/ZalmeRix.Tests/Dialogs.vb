@@ -29,8 +29,7 @@ Public Class Dialogs
         Private ReadOnly _control As New Control
 
         Public Sub New()
-            _control.CreateControl()
-            Dim handle = _control.Handle
+            Dim handle = _control.Handle ' BeginInvoke needs it
         End Sub
 
         Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
@@ -47,6 +46,25 @@ Public Class Dialogs
     End Class
 
     <ThreadStatic> Private Shared _context As TestThreadContext
+
+    ''' <summary>Pumps messages until the condition holds (an async load ended) or 30 seconds pass.</summary>
+    Public Shared Sub Bekle(kosul As Func(Of Boolean))
+        Dim son = Now.AddSeconds(30)
+        Do Until kosul() OrElse Now > son
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs a step (answering its message boxes) and waits until the grid got a new data source.</summary>
+    Public Shared Function Yenile(grid As DevExpress.XtraGrid.GridControl, adim As Action) As Dialogs
+        Dim eski = grid.DataSource
+        Return Run(Sub()
+                       adim()
+                       Bekle(Function() grid.DataSource IsNot eski AndAlso grid.DataSource IsNot Nothing)
+                   End Sub)
+    End Function
 
     Public Sub Watch(action As Action)
         Dim previous = Threading.SynchronizationContext.Current

@@ -46,24 +46,6 @@ Public Class ExistingJobTests
                    "VALUES (@u,@a,'20300101','20300101',@k,0,@s,2)", "@u", kulKod, "@a", metin, "@k", kod, "@s", siraNo)
     End Sub
 
-    ''' <summary>Pumps messages until the condition holds (an async load ended) or 30 seconds pass.</summary>
-    Private Shared Sub Bekle(kosul As Func(Of Boolean))
-        Dim son = Now.AddSeconds(30)
-        Do Until kosul() OrElse Now > son
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
-
-    ''' <summary>Runs a step (answering its message boxes) and waits until the grid got a new data source.</summary>
-    Private Shared Function Yenile(grid As DevExpress.XtraGrid.GridControl, adim As Action) As Dialogs
-        Dim eski = grid.DataSource
-        Return Dialogs.Run(Sub()
-                               adim()
-                               Bekle(Function() grid.DataSource IsNot eski AndAlso grid.DataSource IsNot Nothing)
-                           End Sub)
-    End Function
-
     ''' <summary>The trimmed values of a column, of the rows whose TEKAKTKOD is kod when one is given.</summary>
     Private Shared Function Degerler(view As ColumnView, alan As String, Optional kod As String = Nothing) As String()
         Return Enumerable.Range(0, view.DataRowCount).
@@ -118,7 +100,7 @@ Public Class ExistingJobTests
         Dim p As New FrmAktivitePano
         Dim d = Dialogs.Run(Sub()
                                 p.Show()
-                                Bekle(Function() p.txttar2.EditValue IsNot Nothing AndAlso kodlar.All(Function(k) Degerler(p.GridView1, "TEKAKTKOD").Contains(k)))
+                                Dialogs.Bekle(Function() p.txttar2.EditValue IsNot Nothing AndAlso kodlar.All(Function(k) Degerler(p.GridView1, "TEKAKTKOD").Contains(k)))
                             End Sub)
         Assert.Empty(d.Messages)
         Return p
@@ -201,7 +183,7 @@ Public Class ExistingJobTests
             p.XtraTabControl1.SelectedTabPage = p.XtraTabPage2
             p.txttar.EditValue = New Date(2031, 2, 1)
             p.txttar2.EditValue = New Date(2031, 2, 28)
-            Assert.Empty(Yenile(p.GridControl2, AddressOf p.btnlist.PerformClick).Messages)
+            Assert.Empty(Dialogs.Yenile(p.GridControl2, AddressOf p.btnlist.PerformClick).Messages)
             Assert.Equal({"1"}, Degerler(p.GridView2, "TEKAKTSIRANO", "T10-PL"))
             Odakla(p.GridView2, "TEKAKTKOD", "T10-PL")
             Assert.Equal({"T10-PL tamam", "T10-PL notu"}, {p.MemoEdit1.Text, p.MemoEdit2.Text})
@@ -287,7 +269,7 @@ Public Class ExistingJobTests
             k.txtSonTar.EditValue = New Date(2031, 6, 30)
             For Each durum In {("TEKAKTTAMAM", "1 2"), ("1", "2"), ("0", "1")}
                 k.RadioGroup1.EditValue = durum.Item1
-                Assert.Empty(Yenile(k.GridControl1, AddressOf k.SimpleButton1.PerformClick).Messages)
+                Assert.Empty(Dialogs.Yenile(k.GridControl1, AddressOf k.SimpleButton1.PerformClick).Messages)
                 Assert.Equal(durum.Item2, Sirali(Degerler(k.TileView1, "TEKAKTSIRANO", "T10-KB")))
             Next
             k.txtGroup.SelectedIndex = k.txtGroup.Properties.Items.Cast(Of Object).ToList().FindIndex(Function(c) c.ToString() = "Durumu")
@@ -308,10 +290,10 @@ Public Class ExistingJobTests
         Aktivite("T10-RP", 0, 2, 2, False, New Date(2031, 9, 4), "Telefon", "87520")
         Dim r As New FrmAktiviteReport
         Try
-            Yenile(r.GridControl8, AddressOf r.Show)
+            Dialogs.Yenile(r.GridControl8, AddressOf r.Show)
             r.txtilktar.EditValue = New Date(2031, 8, 1)
             r.txtsontar.EditValue = New Date(2031, 8, 31)
-            Assert.Empty(Yenile(r.GridControl8, AddressOf r.SimpleButton1.PerformClick).Messages)
+            Assert.Empty(Dialogs.Yenile(r.GridControl8, AddressOf r.SimpleButton1.PerformClick).Messages)
             Assert.Equal({"1"}, Degerler(r.GridView8, "TEKAKTSIRANO", "T10-RP"))
             Assert.Equal({"Rapor Tekstil"}, Degerler(r.GridView8, "CARUNVAN", "T10-RP"))
         Finally

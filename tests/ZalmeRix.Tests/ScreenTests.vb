@@ -27,23 +27,6 @@ Public Class ScreenTests
         db.Execute("INSERT INTO ETA_MASTERTLF..TKULDETAY (KULKOD,KULADI) VALUES (@k,@a)", "@k", kod, "@a", ad)
     End Sub
 
-    ''' <summary>Pumps messages until the condition holds (an async load ended) or 30 seconds pass.</summary>
-    Private Shared Sub Bekle(kosul As Func(Of Boolean))
-        Dim son = Now.AddSeconds(30)
-        Do Until kosul() OrElse Now > son
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Runs a step, then waits until the grid has been given a new data source.</summary>
-    Private Shared Sub Yenilenir(grid As DevExpress.XtraGrid.GridControl, adim As Action)
-        Dim eski = grid.DataSource
-        adim()
-        Bekle(Function() grid.DataSource IsNot eski AndAlso grid.DataSource IsNot Nothing)
-    End Sub
-
     Private Shared Function Degerler(view As DevExpress.XtraGrid.Views.Grid.GridView, alan As String) As List(Of String)
         Return Enumerable.Range(0, view.DataRowCount).Select(Function(i) view.GetRowCellValue(i, alan).ToString().Trim()).ToList()
     End Function
@@ -59,18 +42,20 @@ Public Class ScreenTests
         Aktivite("ATM-2", 1, False, New Date(2031, 1, 5, 11, 0, 0), "yalnız bana", Islemler.KulKod)
         Dim f As New FrmAktiviteAtamalarim
         Try
-            Yenilenir(f.GridControl1, AddressOf f.Show)
+            Dialogs.Yenile(f.GridControl1, AddressOf f.Show)
             Dim kodlar = Degerler(f.GridView1, "TEKAKTKOD")
             Assert.Contains("ATM-1", kodlar)
             Assert.DoesNotContain("ATM-2", kodlar)
-            f.GridView1.FocusedRowHandle = kodlar.IndexOf("ATM-1")
-            Bekle(Function() Degerler(f.GridView2, "TEKAKTILGSATKOD").Contains("U-ATM"))
+            Dialogs.Run(Sub()
+                            f.GridView1.FocusedRowHandle = kodlar.IndexOf("ATM-1")
+                            Dialogs.Bekle(Function() Degerler(f.GridView2, "TEKAKTILGSATKOD").Contains("U-ATM"))
+                        End Sub)
             Assert.Equal({Islemler.KulKod, "U-ATM"}, Degerler(f.GridView2, "TEKAKTILGSATKOD").OrderBy(Function(x) x).ToArray())
 
             db.Execute("UPDATE TEKAKT SET TEKAKTTAMAM=1 WHERE TEKAKTKOD='ATM-1'")
-            Yenilenir(f.GridControl1, Sub() f.RadioGroup1.EditValue = "1")
+            Dialogs.Yenile(f.GridControl1, Sub() f.RadioGroup1.EditValue = "1")
             Assert.Contains("ATM-1", Degerler(f.GridView1, "TEKAKTKOD"))
-            Yenilenir(f.GridControl1, Sub() f.RadioGroup1.EditValue = "0")
+            Dialogs.Yenile(f.GridControl1, Sub() f.RadioGroup1.EditValue = "0")
             Assert.DoesNotContain("ATM-1", Degerler(f.GridView1, "TEKAKTKOD"))
         Finally
             f.Close()
@@ -88,8 +73,8 @@ Public Class ScreenTests
         Dim f As New FrmAktiviteGant
         Try
             Assert.Equal(Date.Today, CDate(f.txtTarih.EditValue))
-            Yenilenir(f.GridControl1, AddressOf f.Show)
-            Yenilenir(f.GridControl1, Sub() f.txtTarih.EditValue = gun)
+            Dialogs.Yenile(f.GridControl1, AddressOf f.Show)
+            Dialogs.Yenile(f.GridControl1, Sub() f.txtTarih.EditValue = gun)
             Assert.Equal({"GNT-2", "GNT-1"}, Degerler(f.GridView1, "TEKAKTKOD").ToArray())
             Assert.Equal("Gant Müşterisi", f.GridView1.GetRowCellValue(1, "CARUNVAN"))
             Assert.Equal(gun.AddHours(14), CDate(f.GridView1.GetRowCellValue(1, "TEKAKTGUNCELLEMETAR")))
