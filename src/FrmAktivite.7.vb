@@ -196,7 +196,7 @@ Partial Public Class FrmAktivite
     ''' <summary>
     ''' Opens the card behind the title: the quote, the customer or lead card, or the stock card.
     ''' </summary>
-    Private Sub txtcarunvan_DoubleClick(sender As Object, e As EventArgs) Handles txtcarunvan.DoubleClick
+    Private Sub txtcarunvan_DoubleClick(sender As Object, e As EventArgs) Handles txtcarunvan.DoubleClick, BarButtonItem10.ItemClick
         Try
             Select Case modul
                 Case 101, 125

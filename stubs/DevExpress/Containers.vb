@@ -455,8 +455,10 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
             MyBase.OnLayout(e)
-            Panel2.Visible = _visibility = SplitPanelVisibility.Both
-            If Not Panel2.Visible Then
+            ' Panel2.Visible reads False on a hidden tab page, whatever it was set to.
+            Dim both = _visibility = SplitPanelVisibility.Both
+            Panel2.Visible = both
+            If Not both Then
                 Panel1.Bounds = ClientRectangle
                 Return
             End If

@@ -411,7 +411,9 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A ButtonEdit whose Combo button (or, when the text is not editable, a click on it) opens a drop-down.</summary>
     Public MustInherit Class PopupBaseEdit
         Inherits ButtonEdit
-        Private _popup As ToolStripDropDown
+        Private _popup As PopupDropDown
+        ''' <summary>What the open drop-down's content does with a key (set by CreateList).</summary>
+        Private _popupKey As Func(Of Keys, Boolean)
 
         Protected Sub New(properties As RepositoryItemButtonEdit)
             MyBase.New(properties)
@@ -442,23 +444,46 @@ Namespace DevExpress.XtraEditors
         Public Sub ShowPopup()
             If Properties.ReadOnly OrElse Not Enabled Then Return
             ClosePopup()
+            _popupKey = Nothing
             Dim content = CreatePopup()
             If content Is Nothing Then Return
-            _popup = New ToolStripDropDown With {.Padding = Padding.Empty, .Font = Font}
+            _popup = New PopupDropDown With {.Padding = Padding.Empty, .Font = Font, .KeyHandler = AddressOf PopupKey}
             Dim host As New ToolStripControlHost(content) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False}
             _popup.Items.Add(host)
             Dim cal = TryCast(content, MonthCalendar)
             If cal IsNot Nothing Then cal.Size = cal.SingleMonthSize
             host.Size = content.Size
             _popup.Show(Me, New Point(0, Height))
-            content.Focus()
         End Sub
 
         Protected Sub ClosePopup()
             Dim p = _popup
             _popup = Nothing
-            If p IsNot Nothing Then p.Close() : p.Dispose()
+            If p IsNot Nothing Then p.Dismiss() : p.Dispose()
         End Sub
+
+        ''' <summary>Escape closes the drop-down; other keys go to its content.</summary>
+        Private Function PopupKey(key As Keys) As Boolean
+            If key = Keys.Escape Then ClosePopup() : Return True
+            Return _popupKey IsNot Nothing AndAlso _popupKey(key)
+        End Function
+
+        ''' <summary>Mono gives a shown drop-down every key (not the control in it) and takes the keyboard back only when
+        ''' the drop-down is dismissed as Escape dismisses it: after Close alone it still holds the keyboard, disposed or not.</summary>
+        Private Class PopupDropDown
+            Inherits ToolStripDropDown
+            Public Property KeyHandler As Func(Of Keys, Boolean)
+
+            Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+                Return KeyHandler(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+            End Function
+
+            ''' <summary>Closes it and gives the keyboard back.</summary>
+            Public Sub Dismiss()
+                If Visible Then ProcessDialogKey(Keys.Escape)
+                Close()
+            End Sub
+        End Class
 
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then ClosePopup()
@@ -498,7 +523,14 @@ Namespace DevExpress.XtraEditors
                              pick(index)
                          End Sub
             AddHandler list.MouseClick, Sub() choose()
-            AddHandler list.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then choose() Else If e.KeyCode = Keys.Escape Then ClosePopup()
+            _popupKey = Function(key)
+                            If key = Keys.Enter Then choose() : Return True
+                            If (key <> Keys.Up AndAlso key <> Keys.Down) OrElse rows.Count = 0 Then Return False
+                            Dim i = If(list.SelectedIndices.Count = 0, -1, list.SelectedIndices(0)) + If(key = Keys.Up, -1, 1)
+                            i = Math.Max(0, Math.Min(rows.Count - 1, i))
+                            list.Items(i).Selected = True : list.Items(i).Focused = True : list.EnsureVisible(i)
+                            Return True
+                        End Function
             Return list
         End Function
     End Class
@@ -527,7 +559,9 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Function ParseText(text As String) As Object
             Dim d As Date
             If text.Trim() = "" Then Return Nothing
-            If Not Date.TryParseExact(text, Properties.EffectiveFormat, Nothing, Globalization.DateTimeStyles.None, d) AndAlso
+            ' The display format, also without its day name ("dd.MM.yyyy dddd" takes 16.12.2026).
+            Dim formats = {Properties.EffectiveFormat, System.Text.RegularExpressions.Regex.Replace(Properties.EffectiveFormat, "\s*d{3,}\s*", " ").Trim()}
+            If Not Date.TryParseExact(text.Trim(), formats, Nothing, Globalization.DateTimeStyles.None, d) AndAlso
                Not Date.TryParse(text, d) Then Return EditValue
             Return If(TypeOf EditValue Is Date AndAlso d.TimeOfDay = TimeSpan.Zero, d.Date + CDate(EditValue).TimeOfDay, d)
         End Function
@@ -540,7 +574,6 @@ Namespace DevExpress.XtraEditors
                                              Dim time = If(TypeOf EditValue Is Date, CDate(EditValue).TimeOfDay, TimeSpan.Zero)
                                              EditValue = e.Start.Date + time
                                          End Sub
-            AddHandler cal.KeyDown, Sub(s, e) If e.KeyCode = Keys.Escape Then ClosePopup()
             Return cal
         End Function
     End Class
@@ -883,6 +916,10 @@ Namespace DevExpress.XtraEditors
             MyBase.New(New RepositoryItemPictureEdit)
             Size = New Size(100, 96)
             Controls.Add(_picture)
+            _picture.ContextMenuStrip = New ContextMenuStrip
+            AddHandler _picture.ContextMenuStrip.Opening, Sub(s, e) e.Cancel = Properties.ReadOnly
+            ' The file dialog opens once the menu has closed and given the keyboard back.
+            _picture.ContextMenuStrip.Items.Add("Load...", Nothing, Sub() BeginInvoke(New MethodInvoker(AddressOf LoadImage)))
         End Sub
 
         Public Shadows ReadOnly Property Properties As RepositoryItemPictureEdit
@@ -899,6 +936,14 @@ Namespace DevExpress.XtraEditors
                 EditValue = value
             End Set
         End Property
+
+        ''' <summary>The context menu's Load: the picture chosen in a file dialog becomes EditValue.</summary>
+        Private Sub LoadImage()
+            Using dialog As New OpenFileDialog With {.Filter = "Images|*.png;*.jpg;*.jpeg;*.bmp;*.gif|All files|*.*"}
+                If dialog.ShowDialog(FindForm()) <> DialogResult.OK Then Return
+                EditValue = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(dialog.FileName)))
+            End Using
+        End Sub
 
         Protected Overrides Sub UpdateDisplay()
             Dim bytes = TryCast(EditValue, Byte())

@@ -632,10 +632,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList()
         End Function
 
-        ''' <summary>The text a cell shows: the column's DisplayFormat or else its cell editor's text, then CustomColumnDisplayText.</summary>
+        ''' <summary>The text a cell shows: a lookup editor's text, else the column's DisplayFormat or else its cell editor's
+        ''' text, then CustomColumnDisplayText.</summary>
         Friend Function GetCellText(rowHandle As Integer, column As GridColumn) As String
             Dim v = GetRowCellValue(rowHandle, column.FieldName)
-            Dim text = If(column.ColumnEdit IsNot Nothing AndAlso column.DisplayFormat.FormatType = FormatType.None,
+            Dim text = If(column.ColumnEdit IsNot Nothing AndAlso (column.DisplayFormat.FormatType = FormatType.None OrElse
+                                                                   TypeOf column.ColumnEdit Is RepositoryItemLookUpEdit),
                           column.ColumnEdit.GetDisplayText(v), column.DisplayFormat.GetDisplayText(v))
             Dim e As New CustomColumnDisplayTextEventArgs(column, v, text)
             RaiseEvent CustomColumnDisplayText(Me, e)

@@ -127,7 +127,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler _grid.ColumnHeaderMouseClick, AddressOf HeaderClick
             AddHandler _grid.ColumnWidthChanged, AddressOf ColumnWidthChanged
             AddHandler _grid.KeyDown, AddressOf GridKeyDown
-            AddHandler _grid.DoubleClick, Sub(s, e) GridControl?.ForwardDoubleClick()
+            ' Mono's DataGridView goes on using itself after it raises DoubleClick: a handler may close the form only after that.
+            AddHandler _grid.DoubleClick, Sub(s, e) _grid.BeginInvoke(New MethodInvoker(Sub() GridControl?.ForwardDoubleClick()))
         End Sub
 
         Public ReadOnly Property OptionsView As New GridOptionsView
