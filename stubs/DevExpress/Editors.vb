@@ -560,7 +560,8 @@ Namespace DevExpress.XtraEditors
             Dim d As Date
             If text.Trim() = "" Then Return Nothing
             ' The display format, also without its day name ("dd.MM.yyyy dddd" takes 16.12.2026).
-            Dim formats = {Properties.EffectiveFormat, System.Text.RegularExpressions.Regex.Replace(Properties.EffectiveFormat, "\s*d{3,}\s*", " ").Trim()}
+            Dim format = Properties.EffectiveFormat
+            Dim formats = {format, System.Text.RegularExpressions.Regex.Replace(format, "\s*d{3,}\s*", " ").Trim()}
             If Not Date.TryParseExact(text.Trim(), formats, Nothing, Globalization.DateTimeStyles.None, d) AndAlso
                Not Date.TryParse(text, d) Then Return EditValue
             Return If(TypeOf EditValue Is Date AndAlso d.TimeOfDay = TimeSpan.Zero, d.Date + CDate(EditValue).TimeOfDay, d)
