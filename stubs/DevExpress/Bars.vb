@@ -100,9 +100,12 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        ''' <summary>Raises ItemClick as a click on one of its links does (nothing when disabled or hidden).</summary>
+        ''' <summary>Raises ItemClick as a click on one of its links does (nothing when disabled or hidden), after the text
+        ''' typed into an editor is taken as its value.</summary>
         Public Sub PerformClick()
-            If _enabled AndAlso _visibility <> BarItemVisibility.Never Then RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
+            If Not _enabled OrElse _visibility = BarItemVisibility.Never Then Return
+            XtraEditors.TextEdit.CommitPending()
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
         End Sub
 
         Protected Overridable Function NewView() As ToolStripItem

@@ -132,6 +132,8 @@ Namespace DevExpress.XtraEditors
         Protected ReadOnly Box As New TextBox With {.BorderStyle = BorderStyle.None}
         Private ReadOnly _picture As New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom, .Visible = False}
         Private _showing As Boolean
+        ''' <summary>The editor whose typed text is not yet its EditValue, if any.</summary>
+        Private Shared _pending As TextEdit
 
         Public Sub New()
             Me.New(New RepositoryItemTextEdit)
@@ -206,8 +208,21 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Private Sub BoxTextChanged(sender As Object, e As EventArgs)
-            If Not _showing AndAlso CommitsWhileTyping Then CommitText(False)
+            If _showing Then
+            ElseIf CommitsWhileTyping Then
+                CommitText(False)
+            Else
+                _pending = Me
+            End If
             OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Turns the text typed into an editor that commits when it is left into its EditValue (a bar item's
+        ''' click or shortcut takes no focus, and the program reads what the editor shows).</summary>
+        Friend Shared Sub CommitPending()
+            Dim edit = _pending
+            _pending = Nothing
+            If edit IsNot Nothing AndAlso Not edit.IsDisposed Then edit.CommitText(True)
         End Sub
 
         ''' <summary>Turns the typed text into EditValue (if it differs from what the value shows).</summary>

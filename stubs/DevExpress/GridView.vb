@@ -31,7 +31,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class GridOptionsView
         Inherits OptionsBase
-        Private _headers As Boolean = True, _autoHeight As Boolean, _indicator As Boolean = True
+        Private _headers As Boolean = True, _autoHeight As Boolean, _indicator As Boolean = True, _autoWidth As Boolean = True
 
         Public Property ShowColumnHeaders As Boolean
             Get
@@ -61,10 +61,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
+        ''' <summary>Columns fit the grid's width, in proportion to their widths.</summary>
+        Public Property ColumnAutoWidth As Boolean
+            Get
+                Return _autoWidth
+            End Get
+            Set(value As Boolean)
+                SetField(_autoWidth, value)
+            End Set
+        End Property
+
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowAutoFilterRow As Boolean
         Public Property ShowFooter As Boolean
-        Public Property ColumnAutoWidth As Boolean = True
         Public Property ColumnHeaderAutoHeight As DefaultBoolean
         Public Property EnableAppearanceEvenRow As Boolean
         Public Property EnableAppearanceOddRow As Boolean
@@ -223,6 +232,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _grid.RowHeadersVisible = OptionsView.ShowIndicator
             If _indicatorWidth > 0 Then _grid.RowHeadersWidth = _indicatorWidth
             _grid.AutoSizeRowsMode = If(OptionsView.RowAutoHeight, DataGridViewAutoSizeRowsMode.AllCells, DataGridViewAutoSizeRowsMode.None)
+            _grid.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
         End Sub
 
         ''' <summary>Rebuilds the grid's columns from the visible GridColumns, then the rows.</summary>
@@ -248,7 +258,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Else
                 col = New DataGridViewTextBoxColumn
             End If
-            col.Name = c.FieldName : col.HeaderText = c.Caption : col.Width = Math.Max(c.Width, 5) : col.Tag = c
+            col.Name = c.FieldName : col.HeaderText = c.Caption : col.Width = Math.Max(c.Width, 5) : col.FillWeight = col.Width : col.Tag = c
             col.SortMode = DataGridViewColumnSortMode.Programmatic
             col.ReadOnly = Not c.OptionsColumn.AllowEdit OrElse (edit IsNot Nothing AndAlso (edit.ReadOnly OrElse Not (
                 TypeOf edit Is RepositoryItemCheckEdit OrElse edit.GetType() Is GetType(RepositoryItemTextEdit) OrElse TypeOf edit Is RepositoryItemMemoEdit)))
@@ -389,7 +399,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
-            If Not _syncing Then DirectCast(e.Column.Tag, GridColumn).Width = e.Column.Width
+            ' Fitted columns keep their own widths as the proportions they are fitted in.
+            If Not _syncing AndAlso Not OptionsView.ColumnAutoWidth Then DirectCast(e.Column.Tag, GridColumn).Width = e.Column.Width
         End Sub
     End Class
 
