@@ -208,11 +208,8 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Private Sub BoxTextChanged(sender As Object, e As EventArgs)
-            If _showing Then
-            ElseIf CommitsWhileTyping Then
-                CommitText(False)
-            Else
-                _pending = Me
+            If Not _showing Then
+                If CommitsWhileTyping Then CommitText(False) Else _pending = Me
             End If
             OnTextChanged(EventArgs.Empty)
         End Sub
