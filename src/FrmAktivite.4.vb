@@ -79,7 +79,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     ' The image was just appended, so its index is the last one.
                                     ' After the eight built-in icons, the first decoded type image
@@ -132,7 +132,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     Code = alma.Images.Count - 1
                                 End Using
@@ -191,7 +191,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     Code = alma.Images.Count - 1
                                 End Using
@@ -241,7 +241,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     Code = alma.Images.Count - 1
                                 End Using
@@ -343,7 +343,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     Code = alma.Images.Count - 1
                                 End Using
@@ -389,7 +389,7 @@ Partial Public Class FrmAktivite
                         If AktiviteTip.RESIM IsNot Nothing AndAlso AktiviteTip.RESIM.Length > 0 Then
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
-                                    Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
                                     alma.AddImage(img)
                                     Code = alma.Images.Count - 1
                                 End Using
@@ -420,7 +420,8 @@ Partial Public Class FrmAktivite
 
             txtcarunvan.ImageOptions.Image = My.Resources.Resources.musteri16
         Catch ex As Exception
-
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

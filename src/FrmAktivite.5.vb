@@ -271,12 +271,13 @@ Partial Public Class FrmAktivite
                         Next
                     End If
                 End If
+                frm.Dispose()
                 ' GridEkle validates the typed codes, moves them into the grid and clears the
                 ' text.
                 GridEkle()
             ElseIf e.Button.Index = 2 Then
                 If txtilgili.Text.Trim <> "" Then
-                    For i As Integer = 0 To GridView1.DataRowCount - 1
+                    For i As Integer = GridView1.DataRowCount - 1 To 0 Step -1
                         ' Removal matches only when the whole text equals one grid code, so a
                         ' ";"-separated list removes nothing.
                         If GridView1.GetRowCellValue(i, "TEKAKTILGSATKOD").ToString.Trim = txtilgili.Text.Trim Then
@@ -438,6 +439,7 @@ Partial Public Class FrmAktivite
                         Exit Sub
                     End If
                     dr.Close()
+                    If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                 End If
             End If
 

@@ -48,7 +48,7 @@ Partial Public Class FrmAktivite
                 If dr.Read = True Then
                     SIPFISREFNO = dr("NO")
                     dr.Close()
-                    komut.CommandText = "delete from HARREFNO WHERE HARREFMODUL=17"
+                    komut.CommandText = "delete from HARREFNO WHERE HARREFMODUL=17 AND HARREFKONU=1"
                     komut.ExecuteNonQuery()
 
                 Else
@@ -126,10 +126,10 @@ Partial Public Class FrmAktivite
                 ",SIPHARKARSILAFLAG,SIPHARTAKIPNO,SIPHARTESSONTAR,SIPHARKALMIKTAR,SIPHARKALMIKTAR2,SIPHARKALMIKTAR3,SIPHAROTVMATRAH,SIPHAROTVTUTAR,SIPHARBENZERKOD)" & vbCrLf & _
                 "SELECT GETDATE(),@REFNO REFNO,3 HARTIPI,2 GCFLAG,1 AKFLAG,1 KAYONC,17 MODUL,@CARKOD CARKOD,@EVRAKNO EVRAKNO,TEKHARSIRANO SIRANO,1 KODTIPI," & vbCrLf & _
                 "CASE WHEN TEKHARSTKKOD<>'' THEN TEKHARSTKKOD ELSE" & vbCrLf & _
-                "CASE WHEN TEKHARISLEM='PK+B' or TEKHARISLEM='Plazma+Basım' THEN '02.SAC.PLZ.KS.BK.'" & vbCrLf & _
-                "WHEN TEKHARISLEM='PK' or TEKHARISLEM='Plazma' THEN '01.SAC.PLZ.KS.'" & vbCrLf & _
-                "WHEN TEKHARISLEM='MK' or TEKHARISLEM='Makas' THEN '03.SAC.MK.KS.'" & vbCrLf & _
-                "WHEN TEKHARISLEM='MK+B' or TEKHARISLEM='Makas+Basım' THEN '04.SAC.MK.KS.BK.'" & vbCrLf & _
+                "CASE WHEN (TEKHARISLEM='PK+B' or TEKHARISLEM='Plazma+Basım') AND TEKHARURETICI<>'İŞÇİLİK' THEN '02.SAC.PLZ.KS.BK.'" & vbCrLf & _
+                "WHEN (TEKHARISLEM='PK' or TEKHARISLEM='Plazma') AND TEKHARURETICI<>'İŞÇİLİK' THEN '01.SAC.PLZ.KS.'" & vbCrLf & _
+                "WHEN (TEKHARISLEM='MK' or TEKHARISLEM='Makas') AND TEKHARURETICI<>'İŞÇİLİK' THEN '03.SAC.MK.KS.'" & vbCrLf & _
+                "WHEN (TEKHARISLEM='MK+B' or TEKHARISLEM='Makas+Basım') AND TEKHARURETICI<>'İŞÇİLİK' THEN '04.SAC.MK.KS.BK.'" & vbCrLf & _
                 "WHEN (TEKHARISLEM='LK' or TEKHARISLEM='Lazer') AND TEKHARURETICI<>'İŞÇİLİK'  THEN '11.SAC.LZR.KS'" & vbCrLf & _
                 "WHEN (TEKHARISLEM='LK+B' or  TEKHARISLEM='Lazer+Basım') AND  TEKHARURETICI<>'İŞÇİLİK' THEN '12.SAC.LZR.KS.BK'" & vbCrLf & _
                 "WHEN (TEKHARISLEM='OK' or  TEKHARISLEM='Oksijen' or TEKHARISLEM='oksijen') AND TEKHARURETICI<>'İŞÇİLİK' THEN '10.SAC.OKS.KS.'" & vbCrLf & _
@@ -224,7 +224,7 @@ Partial Public Class FrmAktivite
                 xmlreader.Close()
 
             Catch ex As Exception
-
+                If xmlreader IsNot Nothing Then xmlreader.Close()
             End Try
             ' Encoding.Default is the machine's ANSI code page, so files written here are read
             ' back correctly on machines with the same code page.
@@ -245,7 +245,7 @@ Partial Public Class FrmAktivite
             writer.WriteEndDocument()
             writer.Close()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -175,7 +175,7 @@ Partial Public Class FrmAktivite
             ' flag.
             Bekle = False
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -51,11 +51,14 @@ Public Class FrmAktiviteAciklama
 
                 DrCek.Close()
             End If
+            If baglan.State = ConnectionState.Open Then baglan.Close()
 
             ' Reset after the memo is filled, since filling it raises TextChanged and sets the
             ' flag.
             Bekle = False
         Catch ex As Exception
+            If baglan.State = ConnectionState.Open Then baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -125,6 +128,7 @@ Public Class FrmAktiviteAciklama
             Bekle = False
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception
+            If baglan.State = ConnectionState.Open Then baglan.Close()
             Me.Msg.Hata(ex)
         End Try
     End Sub

@@ -8,6 +8,7 @@ Partial Class FrmAktiviteKanban
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing Then Timer.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 

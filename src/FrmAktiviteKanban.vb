@@ -29,6 +29,7 @@ Public Class FrmAktiviteKanban
             Aktivite.Eski_teklifduz_activite(0, CInt(TileView1.GetFocusedRowCellValue("TEKAKTSIRANO").ToString), TileView1.GetFocusedRowCellValue("TEKAKTKOD").ToString)
             Aktivite.ShowDialog()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -53,6 +54,7 @@ Public Class FrmAktiviteKanban
             TileView1.ExportToXls(".\" & Text & ".xls")
             Process.Start(".\" & Text & ".xls")
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -35,10 +35,10 @@ Partial Public Class FrmAktivitePano
     ''' selected. Any failure is shown through Msg.Hata.
     ''' </summary>
     Public Sub ListAciklama(ByVal kod As String, ByVal refno As String, ByVal sirano As String, ByVal modul As String)
+        Dim Con As New SqlConnection(Baglanti.ConnectionString)
         Try
 
 
-            Dim Con As New SqlConnection(Baglanti.ConnectionString)
             If Con.State = ConnectionState.Open Then Con.Close()
             Con.Open()
 
@@ -82,6 +82,7 @@ WHERE [TEKACIKKOD]=@kod AND [TEKACIKREFNO]=@refno AND
 
             If Con.State = ConnectionState.Open Then Con.Close()
         Catch ex As Exception
+            If Con.State = ConnectionState.Open Then Con.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -158,7 +159,7 @@ WHERE [TEKACIKKOD]=@kod AND [TEKACIKREFNO]=@refno AND
             End If
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -158,6 +158,7 @@ Partial Public Class FrmAktivitePano
                                 e.Cache.DrawImage(bmp, e.Bounds.Location)
 
                             End Using
+                            imageFromResources.Dispose()
                         End Using
                     End If
 
@@ -201,9 +202,11 @@ Partial Public Class FrmAktivitePano
                 ' Only the first selected customer is used.
                 Dim frm As New FrmAktivite(0, frmCari.Result(0).CarKod, 2)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
+            frmCari.Dispose()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -358,6 +361,7 @@ Partial Public Class FrmAktivitePano
             ' Icons load after the data, so cells painted before this call draw no icon.
             YukleAktiviteTipResimleri()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

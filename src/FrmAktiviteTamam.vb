@@ -161,7 +161,7 @@ Public Class FrmAktiviteTamam
                     txttamam.Text = MyDataReader("TEKAKTOKMESAJ").ToString.Trim
                     AktiviteNotu = MyDataReader("TEKAKTNOT").ToString.Trim
 
-                    txtTamamlamaTar.Text = CType(MyDataReader("TEKAKTGUNCELLEMETAR").ToString, Date).ToString("dd.MM.yyyy dddd HH:mm:ss")
+                    If Not IsDBNull(MyDataReader("TEKAKTGUNCELLEMETAR")) Then txtTamamlamaTar.Text = CType(MyDataReader("TEKAKTGUNCELLEMETAR").ToString, Date).ToString("dd.MM.yyyy dddd HH:mm:ss")
                     txtTamamlayan.Text = MyDataReader("TEKAKTGUNCELLEYEN").ToString
                     MyDataReader.Close()
 
@@ -184,13 +184,13 @@ Public Class FrmAktiviteTamam
             If Baglanti.State = 1 Then Baglanti.Close()
             Bekle = False
         Catch ex As Exception
-
+            If Baglanti.State = 1 Then Baglanti.Close()
         End Try
     End Sub
 
     Private Sub txttamam_TextChanged(sender As Object, e As EventArgs) Handles txttamam.TextChanged
         Try
-            Bekle = False
+            Bekle = True
         Catch ex As Exception
 
         End Try

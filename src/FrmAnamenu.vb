@@ -119,7 +119,7 @@ Public Class FrmAnamenu
             frmgorev.yeni_gorev()
             frmgorev.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -129,7 +129,7 @@ Public Class FrmAnamenu
             Dim frmGant As New FrmAktiviteGant
             frmGant.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -146,7 +146,7 @@ Public Class FrmAnamenu
             Dim frmgorev As New FrmAktiviteReport
             frmgorev.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -163,7 +163,7 @@ Public Class FrmAnamenu
                 frm.Show()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -173,7 +173,7 @@ Public Class FrmAnamenu
             Dim frmTip As New FrmTanAktiviteTip
             frmTip.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -183,7 +183,7 @@ Public Class FrmAnamenu
             Dim frmGirisCikis As New FrmListKullaniciGirisCikis
             frmGirisCikis.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub

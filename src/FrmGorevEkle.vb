@@ -513,7 +513,7 @@ GROUP BY EKIPACIKLAMA,EKIPFISID ORDER BY EKIPACIKLAMA"
 
     Private Sub txtaciklama_TextChanged(sender As Object, e As EventArgs) Handles txtaciklama.TextChanged, txtBaslaSaat.TextChanged, txtBitisSaat.TextChanged
         Try
-            bekle = False
+            bekle = True
         Catch ex As Exception
         End Try
     End Sub

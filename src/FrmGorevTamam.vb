@@ -20,16 +20,18 @@ Public Class FrmGorevTamam
             Dim Komut As New SqlClient.SqlCommand
             With Komut
                 .Connection = Baglanti
-                .CommandText = "select TOP 1 TAMAMLANDI, TAMAMLAMA_MESAJI from GOREV WHERE ID='" & id & "'"
+                .CommandText = "select TOP 1 TAMAMLANDI, TAMAMLAMA_MESAJI, ACIKLAMA from GOREV WHERE ID='" & id & "'"
                 Dim sqlRead As SqlClient.SqlDataReader = Komut.ExecuteReader
                 If sqlRead.Read Then
                     tamam = sqlRead.Item("TAMAMLANDI").ToString
                     txttamam.Text = sqlRead.Item("TAMAMLAMA_MESAJI").ToString.Trim
+                    gorevnotu = sqlRead.Item("ACIKLAMA").ToString.Trim
                 End If
             End With
             If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
         Catch ex As Exception
-
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click

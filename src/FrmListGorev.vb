@@ -70,10 +70,13 @@ Public Class FrmListGorev
         Try
             ' The join gives one row per task link whose related person is the current user,
             ' ordered by end date.
-            Dim komut As String = "select * from TGOREV INNER JOIN TGOREVILG ON TGOREV.ID=GOREV_ID WHERE ILGILI='" & KulKod & "' ORDER BY BITIS"
+            Dim komut As String = "select * from TGOREV INNER JOIN TGOREVILG ON TGOREV.ID=GOREV_ID WHERE ILGILI=@KULKOD ORDER BY BITIS"
 
 
             Command.CommandText = komut
+            ' Both queries below take the user code as @KULKOD.
+            Command.Parameters.Clear()
+            Command.Parameters.AddWithValue("@KULKOD", KulKod)
 
             GridControl1.DataSource = DataFill.Datatable(Command)
 
@@ -84,7 +87,7 @@ Public Class FrmListGorev
             Dim komut2 As String = "select DISTINCT TGOREV.ID,TARIH,ONCELIK,ACIKLAMA,BASLANGIC,BITIS,TAMAMLANDI,EKLEYEN,EKLEYENADI " & _
                                    "from TGOREV " & _
                                    " INNER JOIN TGOREVILG ON TGOREV.ID=GOREV_ID " & _
-                                   " WHERE EKLEYEN='" & KulKod & "' AND ILGILI<>'" & KulKod & "' ORDER BY BITIS"
+                                   " WHERE EKLEYEN=@KULKOD AND ILGILI<>@KULKOD ORDER BY BITIS"
 
             ' The shared Command is reused. The first grid must be filled before this text
             ' replaces the first query.
@@ -93,6 +96,7 @@ Public Class FrmListGorev
             GridControl2.DataSource = DataFill.Datatable(Command)
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

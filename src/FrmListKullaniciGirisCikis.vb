@@ -31,7 +31,7 @@ Public Class FrmListKullaniciGirisCikis
             secGirisCikis.ValueMember = "ID"
             secGirisCikis.DisplayMember = "NAME"
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -67,8 +67,8 @@ Public Class FrmListKullaniciGirisCikis
     Sub Liste()
         Try
             GroupControl1.Focus()
-            ' The grid is cleared before querying, so a failed query leaves it empty, since errors
-            ' here are not shown.
+            ' The grid is cleared before querying, so a failed query leaves it empty and shows
+            ' the error.
             GridControl1.DataSource = Nothing
 
             Dim StrS As String = ""
@@ -78,7 +78,7 @@ Public Class FrmListKullaniciGirisCikis
             If txtIlkTar.EditValue Is Nothing = False And txtSonTar.EditValue Is Nothing = False Then
                 StrS &= " AND t.GCTAR BETWEEN @ILKTAR AND @SONTAR"
                 Parametreler.Add(New SqlClient.SqlParameter("@ILKTAR", con.DateToSting(CDate(txtIlkTar.EditValue))))
-                Parametreler.Add(New SqlClient.SqlParameter("@SONTAR", con.DateToSting(CDate(txtSonTar.EditValue))))
+                Parametreler.Add(New SqlClient.SqlParameter("@SONTAR", con.DateToSting(CDate(txtSonTar.EditValue)) & " 23:59:59"))
             End If
 
             If txtKulKod.Text <> "" Then
@@ -150,11 +150,13 @@ Public Class FrmListKullaniciGirisCikis
             Dim da As New SqlClient.SqlDataAdapter(Komut)
             Dim dt As New DataTable
             da.Fill(dt)
+            Baglan.Close()
 
             GridControl1.DataSource = dt
 
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -16,7 +16,7 @@ Partial Public Class FrmTanAktiviteTip
     Dim Msg As New Messages(Islemler.ApplicationName)
     ''' <summary>
     ''' Only the description and module TextChanged handler sets this. Changes to the picture or to
-    ''' the active flag do not set it. Save, delete and grid load clear it.
+    ''' the active flag do not set it. Save, delete, Yeni and grid load clear it.
     ''' </summary>
     Dim Bekle As Boolean = False 'Yeni Kayıt Uyarması Değişkeni
     Private con As New Convert
@@ -42,8 +42,10 @@ Partial Public Class FrmTanAktiviteTip
             Dim dt As New DataTable
             Dim da As New SqlDataAdapter(cmdy)
             da.Fill(dt)
+            Baglan.Close()
             GridControl1.DataSource = dt
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -55,6 +57,7 @@ Partial Public Class FrmTanAktiviteTip
             checkAktif.Checked = True
             picResim.Image = ResimYok
             Liste()
+            Bekle = False
 
         Catch ex As Exception
             Msg.Hata(ex)
@@ -192,7 +195,7 @@ Partial Public Class FrmTanAktiviteTip
 
     Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
-            If txtId.Text.Trim = "" Then
+            If txtId.Text.Trim = "" Or txtId.Text.Trim = "0" Then
                 Msg.Mesaj("Silinecek Kayıt Bulunamadı ...", True)
                 Exit Sub
             End If
@@ -242,12 +245,13 @@ Partial Public Class FrmTanAktiviteTip
                     txtAciklama.Text = row("ACIKLAMA")
                     txtModul.EditValue = row("MODUL")
                     txtId.Text = row("ID")
+                    btnSil.Enabled = True
                     If Not IsDBNull(DR("RESIM")) Then
                         Dim imageData As Byte() = DirectCast(DR("RESIM"), Byte())
                         ' An empty byte array is treated the same as NULL: no picture.
                         If imageData.Length > 0 Then
                             Using ms As New MemoryStream(imageData)
-                                picResim.Image = Image.FromStream(ms)
+                                picResim.Image = New Bitmap(Image.FromStream(ms))
                             End Using
                         Else
                             picResim.Image = Nothing
@@ -267,7 +271,7 @@ Partial Public Class FrmTanAktiviteTip
                     DR.Close()
                 Else
                     DR.Close()
-                    ' Nothing in this form enables the button again.
+                    ' A later double-click on a row that is found enables it again.
                     btnSil.Enabled = False
                     Msg.Mesaj("Kayıt Bulunamadı", True)
                 End If

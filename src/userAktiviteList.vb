@@ -21,8 +21,8 @@ Public Class userAktiviteList
     ''' </summary>
     Public Sub Getir(ByVal refno As Integer, ByVal sirano As Integer, ByVal kod As String, ByVal modul As Integer)
 
+        Dim Kom As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
         Try
-            Dim Kom As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
             If Kom.State = ConnectionState.Open Then Kom.Close()
             Kom.Open()
             Dim cmd As New SqlClient.SqlCommand()
@@ -44,7 +44,8 @@ Public Class userAktiviteList
 
 
         Catch ex As Exception
-
+            If Kom.State = ConnectionState.Open Then Kom.Close()
+            msg.Hata(ex)
         End Try
     End Sub
 #End Region

@@ -62,6 +62,8 @@ Public Class AktiviteServiceTests
         db.Execute("INSERT INTO SATKART (SATKOD,SATUNVAN) VALUES (@k,@u)", "@k", "KAN-S", "@u", "Kanban Aday")
         Aktivite("KAN-C", 0, 1, 2, "U-KAN1", False, New Date(2030, 2, 1, 8, 0, 0), New Date(2030, 3, 1, 18, 0, 0), ilgililer:={"U-KAN1"})
         Aktivite("KAN-S", 0, 1, 43, "U-KAN1", False, New Date(2030, 2, 3, 23, 59, 0), New Date(2030, 3, 5), ilgililer:={"U-KAN2"})
+        ' The same code, module and sequence number under another reference number: each keeps its own person.
+        Aktivite("KAN-S", 7, 1, 43, "U-KAN1", False, New Date(2030, 2, 2), New Date(2030, 3, 5), ilgililer:={"U-KAN3"})
         Aktivite("KAN-C", 0, 2, 2, "U-KAN1", True, New Date(2030, 2, 2), ilgililer:={"U-KAN1"})
         Aktivite("KAN-X", 0, 1, 101, "U-KAN1", False, New Date(2030, 2, 2), ilgililer:={"U-KAN1"})
 
@@ -69,7 +71,8 @@ Public Class AktiviteServiceTests
         Dim birKisi = Await service.KanbanGetirAsync(False, New Date(2030, 2, 1), New Date(2030, 2, 3), False, "U-KAN1", "ETA_MASTERTLF")
         Dim guncelleme = Await service.KanbanGetirAsync(False, New Date(2030, 3, 1), New Date(2030, 3, 1), True, "%", "ETA_MASTERTLF")
 
-        Assert.Equal({"KAN-C", "KAN-S"}, Kodlar(ikisi))
+        Assert.Equal({"KAN-C", "KAN-S", "KAN-S"}, Kodlar(ikisi))
+        Assert.Equal({"0 U-KAN2", "7 U-KAN3"}, ikisi.Select("TEKAKTKOD='KAN-S'").Select(Function(r) r("TEKAKTREFNO").ToString() & " " & r("TEKAKTILGSATKOD").ToString()).OrderBy(Function(x) x))
         Dim cari = ikisi.Select("TEKAKTKOD='KAN-C'")(0), aday = ikisi.Select("TEKAKTKOD='KAN-S'")(0)
         Assert.Equal("Kanban Cari A.Ş.", cari("CARUNVAN"))
         Assert.Equal("Kanban Bir", cari("ILGILI"))

@@ -214,7 +214,10 @@ Public Class ExistingJobTests
         Aktivite("T10-PX", 0, 1, 2, False, New Date(2031, 3, 5), "Telefon", "T10-U2")
         Dim p = PanoAc("T10-PT", "T10-PX")
         Try
-            Assert.Contains("Lütfen Tamamlama Bilgisini Giriniz ...", Tamamla(p, "T10-PT", " ").Messages)
+            Dim bos = Tamamla(p, "T10-PT", " ").Messages
+            Assert.Contains("Lütfen Tamamlama Bilgisini Giriniz ...", bos)
+            ' The typed text is not saved, so closing asks first.
+            Assert.Contains("Ekrandaki Bilgi Kayıt Edilmemiş." & vbNewLine & "Yinede Pencereyi Kapatmak İstediğinizden Emin misiniz ...", bos)
             Assert.Contains("Bu Aktivite İle Siz İlgili Değilsiniz ...", Tamamla(p, "T10-PX", "Arandı").Messages)
             Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM TEKAKT WHERE TEKAKTKOD IN ('T10-PT','T10-PX') AND TEKAKTTAMAM=1")))
             Assert.Contains("Kayıt başarıyla kaydedildi.", Tamamla(p, "T10-PT", "Teklif iletildi").Messages)

@@ -97,6 +97,9 @@ Public Class GorevTests
         Assert.Equal("Açılacak görev", g.txtaciklama.Text)
         Assert.Equal(2, g.GridView2.DataRowCount)
         g.txtaciklama.Text = "Güncellenen görev"
+        ' The edit is unsaved: Yeni Görev asks first, and Cancel keeps it.
+        Assert.Single(Dialogs.Run(Sub() g.btnYeni.PerformClick(), DialogResult.Cancel).Messages)
+        Assert.Equal("Güncellenen görev", g.txtaciklama.Text)
         Dim d = Dialogs.Run(Sub() g.btnKaydet.PerformClick())
         Assert.Single(d.Messages)
         Assert.Equal(1, CInt(db.Scalar("SELECT COUNT(*) FROM TGOREV WHERE ACIKLAMA IN ('Açılacak görev','Güncellenen görev')")))
@@ -132,7 +135,11 @@ Public Class GorevTests
         Dim id = Kaydet(g, "Tamamlanacak görev", "G1")
         Assert.Contains("İlgili Değilsiniz", Tamamla(TamamAc(g, "87520", True, id), "87520").Single())
         Assert.False(CBool(db.Scalar("SELECT TAMAMLANDI FROM TGOREV WHERE ID=" & id)))
-        Assert.Equal("Görev Başarıyla Tamamlandı ...", Tamamla(TamamAc(g, "G1", False, id), "G1").Single())
+        ' A double-click on the title takes the task's description as the message.
+        Dim t = TamamAc(g, "G1", False, id)
+        t.LabelControl1.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.LabelControl1, {EventArgs.Empty})
+        Assert.Equal("Tamamlanacak görev", t.txttamam.Text)
+        Assert.Equal("Görev Başarıyla Tamamlandı ...", Tamamla(t, "G1").Single())
         Assert.True(CBool(db.Scalar("SELECT TAMAMLANDI FROM TGOREV WHERE ID=" & id)))
         ' A second task of G1, so that focusing our row moves the focus from another one.
         g.btnYeni.PerformClick()

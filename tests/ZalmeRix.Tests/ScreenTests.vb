@@ -159,6 +159,10 @@ Public Class ScreenTests
             Assert.Equal("08:30", liste.GridViewGirisCikis.GetRowCellValue(0, "GIRISSAATI"))
             Assert.Equal("17:15", liste.GridViewGirisCikis.GetRowCellValue(0, "CIKISSAATI"))
             Assert.Equal("8:45", liste.GridViewGirisCikis.GetRowCellValue(0, "CALISMASURESI"))
+            ' A range that ends on the day itself still lists that day's times.
+            liste.txtSonTar.EditValue = gun
+            Dialogs.Run(Sub() liste.btnListele.PerformClick())
+            Assert.Equal(1, liste.GridViewGirisCikis.DataRowCount)
 
             Islemler.KulInfo.KULYETKIKOD = 72
             Dim yetkisiz As New FrmListKullaniciGirisCikis
