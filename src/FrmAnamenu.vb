@@ -81,7 +81,7 @@ Public Class FrmAnamenu
         Islemler.Path.DizaynPath = Application.StartupPath & "\Design"
 
         ' A separate connection built from the same string leaves TfondbContext untouched. It is
-        ' closed again once the users are read.
+        ' closed again once the users are read, or when reading them fails.
         Dim connection As New SqlClient.SqlConnection(TfondbContext.ConnectionString)
         If connection.State = ConnectionState.Open Then connection.Close()
         connection.Open()
@@ -93,8 +93,11 @@ Public Class FrmAnamenu
 
         ' Fill adds rows to the shared table. A second call adds the users again unless that table
         ' has a primary key.
-        da.Fill(Islemler.DtKullanicilar)
-        If connection.State = ConnectionState.Open Then connection.Close()
+        Try
+            da.Fill(Islemler.DtKullanicilar)
+        Finally
+            If connection.State = ConnectionState.Open Then connection.Close()
+        End Try
 
     End Sub
 

@@ -19,6 +19,8 @@ Partial Public Class FrmTanAktiviteTip
     ''' the active flag do not set it. Save, delete, Yeni and grid load clear it.
     ''' </summary>
     Dim Bekle As Boolean = False 'Yeni Kayıt Uyarması Değişkeni
+    ''' <summary>The placeholder that Yeni shows. While it is shown, Kaydet stores no picture.</summary>
+    Dim BosResim As Image = ResimYok
     Private con As New Convert
 
     Sub New()
@@ -55,7 +57,7 @@ Partial Public Class FrmTanAktiviteTip
             txtId.Text = 0
             txtModul.EditValue = 43
             checkAktif.Checked = True
-            picResim.Image = ResimYok
+            picResim.Image = BosResim
             Liste()
             Bekle = False
 
@@ -104,9 +106,10 @@ Partial Public Class FrmTanAktiviteTip
                 Exit Sub
             End If
 
-            ' The picture is always stored as PNG bytes, whatever format it was loaded in.
+            ' The picture is always stored as PNG bytes, whatever format it was loaded in. Yeni's
+            ' placeholder is stored as NULL.
             Dim Resim As Byte()
-            If Not picResim.Image Is Nothing Then
+            If Not picResim.Image Is Nothing AndAlso picResim.Image IsNot BosResim Then
                 Using ms As New MemoryStream()
                     Dim img As Image = picResim.Image
                     img.Save(ms, ImageFormat.Png)
