@@ -16,7 +16,7 @@ GO
 CREATE TABLE TKULDETAY (
     KULKOD          VARCHAR(40),        -- user code (logical key)
     KULADI          VARCHAR(80),        -- display name
-    KULDEPARTMAN    VARCHAR(40),        -- FrmAktivite.5.vb:55, FrmAktivitePano.5.vb:32
+    KULDEPARTMAN    VARCHAR(40),        -- FrmAktivite.Record.vb:55, FrmAktivitePano.Completed.vb:32
     KULACIKLAMA1    VARCHAR(40),        -- implied (KulInfo.KULACIKLAMA1 = "1" => sees all)
     KULYETKIKOD     INT,                -- implied (KulInfo.KULYETKIKOD)
     KULYONETICI     INT                 -- implied (KulInfo.KULYONETICI)
@@ -64,7 +64,7 @@ GO
 -- ---- activities ----------------------------------------------------------------------
 -- Logical key (TEKAKTKOD, TEKAKTREFNO, TEKAKTSIRANO, TEKAKTMODUL). Must not get columns
 -- named AKTTIP/CARUNVAN/CARKOD/YORUM/ADRIL/ADRULKE/ADRILCE/TEKAKTILG* nor TEXT types
--- (SELECT DISTINCT ..., * and derived tables in FrmAktivite.5.vb / FrmAktivitePano.5.vb).
+-- (SELECT DISTINCT ..., * and derived tables in FrmAktivite.Record.vb / FrmAktivitePano.Completed.vb).
 CREATE TABLE TEKAKT (
     TEKAKTKOD           VARCHAR(80),
     TEKAKTREFNO         INT,
@@ -114,7 +114,7 @@ CREATE TABLE TMACTEKFIS (
     TEKFISCARKOD    VARCHAR(40)
 );
 
-CREATE TABLE TEKFIS (                   -- used only by siparis_acma_kayit (FrmAktivite.6.vb)
+CREATE TABLE TEKFIS (                   -- used only by siparis_acma_kayit (FrmAktivite.OrderAndNotices.vb)
     TEKFISREFNO         INT,
     TEKFISTAR           DATETIME,
     TEKFISTIP           INT,
@@ -313,7 +313,7 @@ CREATE TABLE KIMLIKLER (
     KIMMERNISNO         VARCHAR(40)
 );
 
-CREATE TABLE TBLCASABIT (               -- only when Uygulama = Casablanca (FrmAktivite.4.vb:272)
+CREATE TABLE TBLCASABIT (               -- only when Uygulama = Casablanca (FrmAktivite.Parametreler.vb:272)
     CARI_KOD            VARCHAR(35),
     CARI_ISIM           VARCHAR(100)
 );
