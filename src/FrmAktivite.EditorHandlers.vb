@@ -199,15 +199,15 @@ Partial Public Class FrmAktivite
     Private Sub txtcarunvan_DoubleClick(sender As Object, e As EventArgs) Handles txtcarunvan.DoubleClick, BarButtonItem10.ItemClick
         Try
             Select Case modul
-                Case 101, 125
+                Case Moduller.Teklif, Moduller.ServisTeklif
                     Dim teklif As New ObredexTeklif.FrmTeklif
                     teklif.Eski(teklifrefno)
                     teklif.Show()
-                Case 1003
+                Case Moduller.ObredexTeklif
                     Dim teklif As New ObredexMacTeklif.FrmTeklif
                     teklif.Eski(teklifrefno)
                     teklif.Show()
-                Case 2, 43
+                Case Moduller.Cari, Moduller.Musteri_Adayi
                     Call New FrmCarKart(Kod, modul).Show()
                 Case 1
                     Call New FrmStkKart(Kod).Show()

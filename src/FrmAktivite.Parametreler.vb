@@ -1,4 +1,5 @@
 Imports ObredexCommon
+Imports ObredexCommon.Obredex.Enums
 
 Partial Public Class FrmAktivite
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
@@ -38,7 +39,7 @@ Partial Public Class FrmAktivite
             ' either column.
             GridColumn8.ColumnEdit = RepositoryItemLookUpEdit1
             GridColumn9.ColumnEdit = RepositoryItemLookUpEdit1
-            If modul = 101 Or modul = 125 Then
+            If modul = Moduller.Teklif Or modul = Moduller.ServisTeklif Then
                 ' SqlConnection.Open throws if the connection is already open. Closing first makes
                 ' the Open below work whatever state an earlier step left it in.
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
@@ -102,7 +103,7 @@ Partial Public Class FrmAktivite
                 txtAktiviteTipi.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() With {.ImageIndex = 5, .Description = "Kazanıldı", .Value = "Kazanıldı"})
                 txtAktiviteTipi.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() With {.ImageIndex = 4, .Description = "Kaybedildi", .Value = "Kaybedildi"})
 
-            ElseIf modul = 1003 Then
+            ElseIf modul = Moduller.ObredexTeklif Then
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                 Baglanti.Open()
                 Cmd.Connection = Baglanti
@@ -161,7 +162,7 @@ Partial Public Class FrmAktivite
                 txtAktiviteTipi.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() With {.ImageIndex = 4, .Description = "Kaybedildi", .Value = "Kaybedildi"})
 
                 txtcarunvan.Visible = False
-            ElseIf modul = 106 Then
+            ElseIf modul = Moduller.Satınalmateklif Then
                 Me.Text = "Satınalma Teklif Aktivitesi"
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                 Baglanti.Open()
@@ -228,7 +229,7 @@ Partial Public Class FrmAktivite
                 End If
                 Cmd.Parameters.Clear()
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
-            ElseIf modul = 43 Or modul = 2 Then
+            ElseIf modul = Moduller.Musteri_Adayi Or modul = Moduller.Cari Then
                 Yeni_teklifduz_activite()
                 Me.Text = "Kart Aktivitesi"
                 txtcarunvan.Visible = True
@@ -262,11 +263,11 @@ Partial Public Class FrmAktivite
                 ' The parameter is bound before CommandText is chosen. All three queries use @KOD,
                 ' so one binding serves whichever text is set.
                 Cmd.Parameters.AddWithValue("@KOD", Kod & "")
-                If modul = 43 Then
+                If modul = Moduller.Musteri_Adayi Then
                     ' Every variant aliases its name column to CARUNVAN, so the single read below
                     ' works for supplier and customer cards alike.
                     Cmd.CommandText = "select TOP 1 SATUNVAN AS CARUNVAN from SATKART WITH(NOLOCK) WHERE SATKOD=@KOD"
-                ElseIf modul = 2 Then
+                ElseIf modul = Moduller.Cari Then
 
                     If Islemler.Uygulama = Obredex.Enums.Uygulama.Casablanca Then
                         Cmd.CommandText = "select TOP 1 dbo.TRK(CARI_ISIM) AS CARUNVAN from TBLCASABIT WITH(NOLOCK) WHERE dbo.TRK(CARI_KOD)=@KOD"
@@ -312,7 +313,7 @@ Partial Public Class FrmAktivite
                         Me.Text = "Kalite Döf Aktivitesi"
 
                 End Select
-            ElseIf modul = 124 Then
+            ElseIf modul = Moduller.Servis Then
 
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                 Baglanti.Open()

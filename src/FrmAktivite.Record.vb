@@ -232,7 +232,7 @@ Partial Public Class FrmAktivite
             ' With unsaved edits pending, opening another activity needs confirmation. Cancelling
             ' leaves the current input untouched.
             If Bekle = True Then
-                If Msg.Sor(Msg.AskAdd, 1) = Windows.Forms.DialogResult.OK Then
+                If Msg.Sor(Msg.AskAdd, True) = Windows.Forms.DialogResult.OK Then
 
                 Else
                     Exit Sub
@@ -344,14 +344,14 @@ Partial Public Class FrmAktivite
                         dr.Close()
                     Else
                         dr.Close()
-                        Msg.Mesaj("Seçmiş Olduğunuz İlgili Tabloda Kayıtlı Değil ...", 1)
+                        Msg.Mesaj("Seçmiş Olduğunuz İlgili Tabloda Kayıtlı Değil ...", True)
                     End If
                 Next
 
                 txtilgili.Text = ""
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Else
-                Msg.Mesaj("Lütfen İlgili Seçimi Yapınız ...", 1)
+                Msg.Mesaj("Lütfen İlgili Seçimi Yapınız ...", True)
                 txtilgili.Focus()
                 Exit Sub
             End If
@@ -378,7 +378,7 @@ Partial Public Class FrmAktivite
             ' Starting a new activity over unsaved edits needs the same confirmation.
             If Bekle = True Then
 
-                If Msg.Sor(Msg.AskNew, 1) = Windows.Forms.DialogResult.OK Then
+                If Msg.Sor(Msg.AskNew, True) = Windows.Forms.DialogResult.OK Then
 
                 Else
                     Exit Sub
@@ -413,7 +413,7 @@ Partial Public Class FrmAktivite
                 If tekaktdurumu = "Kazanıldı" Or tekaktdurumu = "Kaybedildi" Then
                     If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                     Msg.Mesaj("Teklif Aktivitesi Durumu " & tekaktdurumu & " Olarak İşaretlenmiş." & vbCrLf &
-                              "Yeni Aktivite Yapılamaz ...", 1)
+                              "Yeni Aktivite Yapılamaz ...", True)
                     Exit Sub
                 End If
             Else
@@ -435,7 +435,7 @@ Partial Public Class FrmAktivite
                         dr.Close()
                         If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                         Msg.Mesaj("Müşteri Adayı Nitelikli Hale Getirilmiş." & vbCrLf &
-                                  "Aktiveti Kayıt Edilemez ...", 1)
+                                  "Aktiveti Kayıt Edilemez ...", True)
                         Exit Sub
                     End If
                     dr.Close()
@@ -682,7 +682,7 @@ Partial Public Class FrmAktivite
                 chkfiresiz.Visible = False
                 ' chkfireli and chkfiresiz appear only on Kazanıldı, and only when one of these
                 ' three conditions holds.
-                If Config(0).MdlYerlesimAnalizi = True Or modul = 101 Or lantek = True Then
+                If Config(0).MdlYerlesimAnalizi = True Or modul = Moduller.Teklif Or lantek = True Then
                     chkfireli.Visible = True
                     chkfiresiz.Visible = True
                 End If

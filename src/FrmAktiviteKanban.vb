@@ -62,7 +62,7 @@ Public Class FrmAktiviteKanban
         Try
             Dim CariKartliste As New FrmListCarKart(True)
             If CariKartliste.ShowDialog = DialogResult.OK Then
-                Dim Aktivite As New FrmAktivite(0, CariKartliste.Result.Item(0).CarKod, 2)
+                Dim Aktivite As New FrmAktivite(0, CariKartliste.Result.Item(0).CarKod, ObredexCommon.Obredex.Enums.Moduller.Cari)
                 Aktivite.ShowDialog()
             End If
         Catch ex As Exception

@@ -200,7 +200,7 @@ Partial Public Class FrmAktivitePano
             Dim frmCari As New ObredexCariForms.FrmListCarKart(True)
             If frmCari.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Only the first selected customer is used.
-                Dim frm As New FrmAktivite(0, frmCari.Result(0).CarKod, 2)
+                Dim frm As New FrmAktivite(0, frmCari.Result(0).CarKod, Obredex.Enums.Moduller.Cari)
                 frm.ShowDialog()
                 frm.Dispose()
             End If
@@ -221,7 +221,7 @@ Partial Public Class FrmAktivitePano
             Else
                 tmpKod = Me.GridView2.GetFocusedRowCellValue("TEKAKTKOD").ToString.Trim
             End If
-            Dim fmr As New FrmAktivite(0, tmpKod, 2)
+            Dim fmr As New FrmAktivite(0, tmpKod, Obredex.Enums.Moduller.Cari)
             fmr.Yeni_teklifduz_activite()
             ' This form is shown non-modally, so this form keeps working while it is open.
             fmr.Show()

@@ -68,9 +68,8 @@ Public Class FrmAktiviteTamam
                 Exit Sub
             End If
 
-            ' State 1 is Open; closing first keeps Open from throwing when a previous step left
-            ' the connection open.
-            If Baglanti.State = 1 Then Baglanti.Close()
+            ' Closing first keeps Open from throwing when a previous step left the connection open.
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Baglanti.Open()
 
             Dim Sorgu As New SqlCommand
@@ -95,7 +94,7 @@ Public Class FrmAktiviteTamam
                 If mydatareader.Read = True Then
 
                 Else
-                    If Baglanti.State = 1 Then Baglanti.Close()
+                    If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                     Msg.Mesaj("Bu Aktivite İle Siz İlgili Değilsiniz ...", True)
                     Exit Sub
                 End If
@@ -118,7 +117,7 @@ Public Class FrmAktiviteTamam
 
             End With
 
-            If Baglanti.State = 1 Then Baglanti.Close()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
 
             Msg.Mesaj(Msg.Saved, False)
 
@@ -128,7 +127,7 @@ Public Class FrmAktiviteTamam
             Me.DialogResult = DialogResult.OK
 
         Catch ex As Exception
-            If Baglanti.State = 1 Then Baglanti.Close()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -140,7 +139,7 @@ Public Class FrmAktiviteTamam
             txtTamamlayan.Text = ""
             txtTamamlamaTar.Text = ""
 
-            If Baglanti.State = 1 Then Baglanti.Close()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Baglanti.Open()
 
             Dim Komut As New SqlCommand
@@ -181,10 +180,10 @@ Public Class FrmAktiviteTamam
 
             End With
 
-            If Baglanti.State = 1 Then Baglanti.Close()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Bekle = False
         Catch ex As Exception
-            If Baglanti.State = 1 Then Baglanti.Close()
+            If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
         End Try
     End Sub
 

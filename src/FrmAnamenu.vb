@@ -43,7 +43,7 @@ Public Class FrmAnamenu
                     ' The time of day becomes the integer id. For example, 14:05:09 gives "140509"
                     ' and so 140509. Before 10:00 the leading zero drops, so 09:05:03 gives 90503.
                     ' Values stay below 235960, well inside Int32.
-                    Dim frm As New FrmAktivite(CInt(Date.Now.ToString("HHmmss")), Aktivite_CARKOD, 2)
+                    Dim frm As New FrmAktivite(CInt(Date.Now.ToString("HHmmss")), Aktivite_CARKOD, ObredexCommon.Obredex.Enums.Moduller.Cari)
                     frm.ShowDialog()
 
                 End If
@@ -54,7 +54,7 @@ Public Class FrmAnamenu
                 If Tedarikci.ShowDialog = DialogResult.OK Then
 
 
-                    Dim frm As New FrmAktivite(0, Tedarikci.Result(0).CarKod, 2)
+                    Dim frm As New FrmAktivite(0, Tedarikci.Result(0).CarKod, ObredexCommon.Obredex.Enums.Moduller.Cari)
                     frm.ShowDialog()
                 End If
         End Select
@@ -159,7 +159,7 @@ Public Class FrmAnamenu
 
             Dim frmList As New FrmListStk(True)
             If frmList.ShowDialog = DialogResult.OK Then
-                ' Stock activities pass 1 as the last argument, while account activities pass 2.
+                ' Stock activities pass module 1 as the last argument, while account activities pass Cari.
                 Dim frm As New FrmAktivite(0, frmList.Result(0).StkKod, 1)
                 ' Show returns at once, so the Try only covers opening the form, not later errors
                 ' inside it.

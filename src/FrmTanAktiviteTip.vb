@@ -29,7 +29,7 @@ Partial Public Class FrmTanAktiviteTip
         InitializeComponent()
         ' InitializeComponent() çağrısından sonra başlatma kodunuzu ekleyin.
         Liste()
-        txtModul.EditValue = 43
+        txtModul.EditValue = CInt(Obredex.Enums.Moduller.Musteri_Adayi)
 
     End Sub
     Sub Liste()
@@ -55,7 +55,7 @@ Partial Public Class FrmTanAktiviteTip
         Try
             txtAciklama.Text = ""
             txtId.Text = 0
-            txtModul.EditValue = 43
+            txtModul.EditValue = CInt(Obredex.Enums.Moduller.Musteri_Adayi)
             checkAktif.Checked = True
             picResim.Image = BosResim
             Liste()

@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Threading
 Imports ObredexCommon.Obredex.Data.TTech.Manage
+Imports ObredexCommon.Obredex.Enums
 
 Namespace Services
 Public NotInheritable Class AktiviteService
@@ -30,10 +31,10 @@ Public NotInheritable Class AktiviteService
                     ") SS WHERE ATANAN<>''"
 
                 Dim komut As New SqlCommand(sql, baglanti)
-                komut.Parameters.Add("@Teklif", SqlDbType.Int).Value = 101
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = 43
-                komut.Parameters.Add("@Servis", SqlDbType.Int).Value = 124
-                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = 2
+                komut.Parameters.Add("@Teklif", SqlDbType.Int).Value = Moduller.Teklif
+                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
+                komut.Parameters.Add("@Servis", SqlDbType.Int).Value = Moduller.Servis
+                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
                 komut.Parameters.Add("@KullaniciKodu", SqlDbType.VarChar, 40).Value = kullaniciKodu
                 komut.Parameters.Add("@Tamamlandi", SqlDbType.Bit).Value = tamamlandi
                 Return komut
@@ -78,8 +79,8 @@ Public NotInheritable Class AktiviteService
         Return SorgulaAsync(
             Function(baglanti)
                 Dim komut As New SqlCommand(sql, baglanti)
-                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = 2
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = 43
+                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
+                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
                 komut.Parameters.Add("@Tamamlandi", SqlDbType.Bit).Value = tamamlandi
                 ' The time part is dropped and the column is cast to DATE, so both end days are
                 ' included in full.
@@ -128,8 +129,8 @@ Public NotInheritable Class AktiviteService
         Return SorgulaAsync(
             Function(baglanti)
                 Dim komut As New SqlCommand(sql, baglanti)
-                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = 2
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = 43
+                komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
+                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
                 komut.Parameters.Add("@IlkTarih", SqlDbType.Date).Value = ilkTarih.Date
                 komut.Parameters.Add("@SonTarih", SqlDbType.Date).Value = sonTarih.Date
                 ' The parameter is added only when the filter text refers to it.
