@@ -11,11 +11,9 @@ Partial Public Class FrmAktivite
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
     Public Sub siparis_acma_kayit(ByVal teklifrefno As Integer)
-        Dim KBaglanti As SqlConnection
         Dim dr As SqlDataReader
         Dim komut As SqlCommand
         Dim tr As SqlTransaction
-        KBaglanti = New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
         Try
             If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Baglanti.Open()

@@ -21,13 +21,10 @@ Partial Public Class FrmAktivite
             alma.AddImage(My.Resources.Resources.MailGelen24)
             alma.AddImage(My.Resources.Resources.MailGiden24)
 
-            Dim CodeImage = 8
-
             ' The blank first entry has no image (-1) and an empty value, so the combo can show
             ' "no activity type".
             txtAktiviteTipi.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() With {.ImageIndex = -1, .Description = "", .Value = ""})
 
-            Dim _DtExternalLookUP As New DataTable
             ' The user list is read from the master database named by Islemler.MasterName. This
             ' same Cmd is reused by every branch below and is passed to ManageAktivite.
             Dim Cmd As New SqlClient.SqlCommand("select KULKOD,KULADI FROM " & Islemler.MasterName & "..TKULDETAY ORDER BY KULADI", Baglanti)

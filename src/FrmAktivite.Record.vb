@@ -245,7 +245,7 @@ Partial Public Class FrmAktivite
 
             ' A ref no of 0 means the activity is keyed by code, as for leads and customers, so
             ' the form's Kod is passed. Otherwise the ref no identifies it and the code is blank.
-            Eski_teklifduz_activite(CType(CType(GridView2.GetFocusedRowCellValue("TEKAKTMODUL"), Integer), Moduller), _
+            Eski_teklifduz_activite(tekmodul, _
                                     tekrefno, _
                                     GridView2.GetFocusedRowCellValue("TEKAKTSIRANO"), _
                                     If(tekrefno = 0, Kod, ""))

@@ -126,7 +126,7 @@ Partial Public Class FrmAktivite
         ' N0 adds group separators, for example "1,234 / 4,000" in an English culture.
         descriptionCount.Text = String.Format("{0:N0} / {1:N0}",
             txtaktivitenot.Text.Length,
-            CType(txtaktivitenot.Properties, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit).MaxLength)
+            txtaktivitenot.Properties.MaxLength)
     End Sub
 
     Private Sub ActivityRecordChanged(sender As Object, e As EventArgs)

@@ -76,7 +76,7 @@ Public Class FrmAktiviteAciklama
         Try
 
             ' Text that is empty or only spaces is rejected before any database work.
-            If MemoEdit1.Text.ToString.Trim = "" Then
+            If MemoEdit1.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen Yorum Giriniz ...", True)
                 Exit Sub
             End If

@@ -38,7 +38,7 @@ Public Class FrmAktiviteKanban
             Dim SecilenCaption As String = ""
             For Each Renkharf As DevExpress.XtraGrid.Columns.GridColumn In TileView1.Columns
                 ' Matched by caption, so captions must stay unique; the first match wins.
-                If Renkharf.Caption.ToString = txtGroup.SelectedItem.ToString Then
+                If Renkharf.Caption = txtGroup.SelectedItem.ToString Then
                     SecilenCaption = Renkharf.FieldName
                     Exit For
                 End If

@@ -65,7 +65,7 @@ Partial Public Class FrmAktivitePano
             Dim gridX As GridView
             ' Export and similar actions follow the active tab: the first tab uses GridView1, any
             ' other tab uses GridView2.
-            If CType(Me.XtraTabControl1.SelectedTabPage, XtraTabPage).Name = Me.XtraTabPage1.Name Then
+            If Me.XtraTabControl1.SelectedTabPage.Name = Me.XtraTabPage1.Name Then
                 gridX = Me.GridView1
             Else
                 gridX = Me.GridView2
@@ -216,7 +216,7 @@ Partial Public Class FrmAktivitePano
             Dim tmpKod As String = ""
             ' This compares against the literal control name, while the export handler compares
             ' against XtraTabPage1.Name. Both agree only while the page keeps that name.
-            If CType(Me.XtraTabControl1.SelectedTabPage, XtraTabPage).Name = "XtraTabPage1" Then
+            If Me.XtraTabControl1.SelectedTabPage.Name = "XtraTabPage1" Then
                 tmpKod = Me.GridView1.GetFocusedRowCellValue("TEKAKTKOD").ToString.Trim
             Else
                 tmpKod = Me.GridView2.GetFocusedRowCellValue("TEKAKTKOD").ToString.Trim
@@ -235,7 +235,7 @@ Partial Public Class FrmAktivitePano
         Try
 
             ' BarButtonItem4 is available only on the first tab.
-            If CType(e.Page, XtraTabPage).Name = Me.XtraTabPage1.Name Then
+            If e.Page.Name = Me.XtraTabPage1.Name Then
                 Me.BarButtonItem4.Visibility = BarItemVisibility.Always
 
             Else
@@ -355,8 +355,7 @@ Partial Public Class FrmAktivitePano
             ' covers leap years; for example, February of a leap year gives a range from the 1st
             ' to the 29th.
             Me.txttar.EditValue = New DateTime(Now.Year, Now.Month, 1)
-            Dim sontarx As New DateTime(Now.Year, Now.Month, DateTime.DaysInMonth(Now.Year, Now.Month))
-            Me.txttar2.EditValue = sontarx
+            Me.txttar2.EditValue = New DateTime(Now.Year, Now.Month, DateTime.DaysInMonth(Now.Year, Now.Month))
 
             ' Icons load after the data, so cells painted before this call draw no icon.
             YukleAktiviteTipResimleri()

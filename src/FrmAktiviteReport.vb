@@ -72,11 +72,9 @@ Public Class FrmAktiviteReport
 
             If yuklemeGoster Then bekleme = New FormYuklemeGosterici(Me, "Aktivite raporu hazırlanıyor ...")
 
-            Dim grid = GridControl8
-
             Dim veri = Await AktiviteVerisi.RaporGetirAsync(txtilktar.EditValue, txtsontar.EditValue, Islemler.KulInfo.KULACIKLAMA1 = "1", Islemler.KulKod, mdltip, Threading.CancellationToken.None)
 
-            grid.DataSource = veri
+            GridControl8.DataSource = veri
         Catch ex As Exception
             Msg.Hata(ex)
         Finally

@@ -71,7 +71,7 @@ Public Class FrmAnamenu
         Islemler.KulInfo.KULYONETICI = 1
         Islemler.MasterName = "ETA_MASTERTLF"
         Islemler.SirketName = "ETA_TFONTECH_2023"
-        Islemler.KulInfo.KULYETKIKOD = CInt("1")
+        Islemler.KulInfo.KULYETKIKOD = 1
 
         Dim Command As New SqlClient.SqlCommand
         Command.Connection = TfondbContext
@@ -89,7 +89,6 @@ Public Class FrmAnamenu
         sqlcommand.Connection = connection
         sqlcommand.CommandText = "select KULKOD,KULADI FROM " & Islemler.MasterName & "..TKULDETAY WITH(NOLOCK) "
         Dim da As New SqlClient.SqlDataAdapter(sqlcommand)
-        Dim dt As New DataTable
 
         ' Fill adds rows to the shared table. A second call adds the users again unless that table
         ' has a primary key.

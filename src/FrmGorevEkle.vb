@@ -474,7 +474,6 @@ GROUP BY EKIPACIKLAMA,EKIPFISID ORDER BY EKIPACIKLAMA"
 
     Private Sub btnSil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
-            Dim yet As String = ""
             If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
             Baglanti.Open()
             Dim cmd As New SqlCommand

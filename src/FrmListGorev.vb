@@ -114,7 +114,7 @@ Public Class FrmListGorev
             Dim secilen As Integer = 0
             ' Any tab other than the first is read from GridView2. Any failure reading the ID ends
             ' silently in the empty Catch, and no form opens.
-            If XtraTabControl1.SelectedTabPage.Name.ToString.Trim = XtraTabPage1.Name Then
+            If XtraTabControl1.SelectedTabPage.Name.Trim = XtraTabPage1.Name Then
                 secilen = GridView1.GetFocusedRowCellValue("ID").ToString.Trim
             Else
                 secilen = GridView2.GetFocusedRowCellValue("ID").ToString.Trim
@@ -130,7 +130,7 @@ Public Class FrmListGorev
     Private Sub BarButtonItem8_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
         Try
             Dim secilen As Integer = 0
-            If XtraTabControl1.SelectedTabPage.Name.ToString.Trim = "XtraTabPage1" Then
+            If XtraTabControl1.SelectedTabPage.Name.Trim = "XtraTabPage1" Then
                 secilen = GridView1.GetFocusedRowCellValue("ID").ToString.Trim
             Else
                 secilen = GridView2.GetFocusedRowCellValue("ID").ToString.Trim
@@ -241,8 +241,6 @@ Public Class FrmListGorev
 
                 Dim rowgorev As Integer = CInt(GridView1.GetFocusedRowCellValue("ID").ToString.Trim)
 
-                Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-
                 ' In dialog mode a double-click on the first grid picks the task and closes with
                 ' OK. The second grid always opens the editor instead.
                 If formdialog Then
@@ -280,7 +278,7 @@ Public Class FrmListGorev
     End Sub
     Private Sub BarButtonItem5_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         Try
-            If XtraTabControl1.SelectedTabPage.Name.ToString.Trim = XtraTabPage1.Name Then
+            If XtraTabControl1.SelectedTabPage.Name.Trim = XtraTabPage1.Name Then
                 ' The grid of the visible tab is exported under that tab's title.
                 Dim exportfrm As New ObredexForms.FrmExport(GridView1, "Görevlerim")
                 exportfrm.Show()

@@ -111,8 +111,7 @@ Partial Public Class FrmTanAktiviteTip
             Dim Resim As Byte()
             If Not picResim.Image Is Nothing AndAlso picResim.Image IsNot BosResim Then
                 Using ms As New MemoryStream()
-                    Dim img As Image = picResim.Image
-                    img.Save(ms, ImageFormat.Png)
+                    picResim.Image.Save(ms, ImageFormat.Png)
                     Resim = ms.ToArray()
                 End Using
             Else
@@ -203,8 +202,6 @@ Partial Public Class FrmTanAktiviteTip
                 Exit Sub
             End If
 
-
-            Dim SiraNo As Integer = 0
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim cmd As New SqlCommand

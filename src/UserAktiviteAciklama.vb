@@ -29,7 +29,7 @@ Public Class UserAktiviteAciklama
             kod = itemsView1.GetFocusedRowCellValue("TEKACIKKOD").ToString.Trim
             ymodul = CType(itemsView1.GetFocusedRowCellValue("TEKACIKMODUL").ToString.Trim, Integer)
             yrefno = CType(itemsView1.GetFocusedRowCellValue("TEKACIKSIRANO").ToString.Trim, Integer)
-            YazOznot = CStr(itemsView1.GetFocusedRowCellValue("TEKACIKKULKOD").ToString.Trim)
+            YazOznot = itemsView1.GetFocusedRowCellValue("TEKACIKKULKOD").ToString.Trim
 
             ' Only the comment's author may edit it: the row's TEKACIKKULKOD must equal the
             ' current user code, otherwise a message is shown and no form opens.
