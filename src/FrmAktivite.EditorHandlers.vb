@@ -30,34 +30,34 @@ Partial Public Class FrmAktivite
                 CMD.Connection = Baglanti
                 CMD.CommandText = "select * from TEKAKTEKIP WHERE EKIPFISID=@EKIPFISID ORDER BY EKIPKULKOD"
                 CMD.Parameters.AddWithValue("@EKIPFISID", txtEkip.EditValue.ToString)
-                Dim dr0 As SqlDataAdapter = New SqlDataAdapter(CMD)
-                Dim dt0 As DataTable = New DataTable()
-                dr0.Fill(dt0)
+                Dim da As SqlDataAdapter = New SqlDataAdapter(CMD)
+                Dim dt As DataTable = New DataTable()
+                da.Fill(dt)
 
-                For i As Integer = 0 To dt0.Rows.Count - 1
+                For i As Integer = 0 To dt.Rows.Count - 1
                     ' The same command is reused, so the previous query's parameters must be
                     ' dropped before @KULKOD is added again.
                     CMD.Parameters.Clear()
                     CMD.CommandText = "SELECT KULKOD FROM " & MasterName & "..TKULDETAY WITH(NOLOCK) WHERE KULKOD=@KULKOD"
-                    CMD.Parameters.AddWithValue("@KULKOD", dt0.Rows(i).Item("EKIPKULKOD").ToString.Trim)
-                    Dim dr0SQ As SqlDataReader
-                    dr0SQ = CMD.ExecuteReader
-                    If dr0SQ.Read() Then
+                    CMD.Parameters.AddWithValue("@KULKOD", dt.Rows(i).Item("EKIPKULKOD").ToString.Trim)
+                    Dim dr As SqlDataReader
+                    dr = CMD.ExecuteReader
+                    If dr.Read() Then
                         ' The reader is closed before anything else runs, because the connection
                         ' cannot run the next command while a reader is open on it.
-                        dr0SQ.Close()
-                        Dim gecici As Integer = 0
+                        dr.Close()
+                        Dim ilicount As Integer = 0
                         ' Skips members whose code is already in the grid, so picking the same
                         ' team twice adds no duplicates.
                         For ii As Integer = 0 To GridView1.DataRowCount - 1
-                            If GridView1.GetRowCellValue(ii, "TEKAKTILGSATKOD").ToString.Trim = dt0.Rows(i).Item("EKIPKULKOD").ToString.Trim Then
-                                gecici = gecici + 1
+                            If GridView1.GetRowCellValue(ii, "TEKAKTILGSATKOD").ToString.Trim = dt.Rows(i).Item("EKIPKULKOD").ToString.Trim Then
+                                ilicount = ilicount + 1
                                 Exit For
                             End If
                         Next
-                        If gecici = 0 Then
+                        If ilicount = 0 Then
                             GridView1.AddNewRow()
-                            GridView1.SetFocusedRowCellValue("TEKAKTILGSATKOD", dt0.Rows(i).Item("EKIPKULKOD").ToString.Trim)
+                            GridView1.SetFocusedRowCellValue("TEKAKTILGSATKOD", dt.Rows(i).Item("EKIPKULKOD").ToString.Trim)
                             GridView1.RefreshRow(GridView1.FocusedRowHandle)
                             GridView1.RefreshRowCell(GridView1.FocusedRowHandle, GridView1.FocusedColumn)
                             GridView1.RefreshData()
@@ -65,9 +65,9 @@ Partial Public Class FrmAktivite
                             ' member is added.
                             GridView1.FocusedRowHandle = 0
                         End If
-                        dr0SQ.Close()
+                        dr.Close()
                     Else
-                        dr0SQ.Close()
+                        dr.Close()
                         ' Shown once for each missing member, so a team with several unknown codes
                         ' shows several messages.
                         Msg.Mesaj("Seçmiş Olduğunuz İlgili Tabloda Kayıtlı Değil ...", True)
@@ -88,10 +88,10 @@ Partial Public Class FrmAktivite
         Try
             ' If txtsirano is blank or not numeric, CInt throws and the empty Catch means no
             ' dialog opens. Comments can only be added once the activity has a row number.
-            Dim k As New FrmAktiviteAciklama(Kod, teklifrefno, modul, CInt(txtsirano.Text.Trim))
+            Dim frm As New FrmAktiviteAciklama(Kod, teklifrefno, modul, CInt(txtsirano.Text.Trim))
             ' Clears the hidden id so the dialog inserts a new comment instead of updating one.
-            k.yeni()
-            If k.ShowDialog() = DialogResult.OK Then
+            frm.yeni()
+            If frm.ShowDialog() = DialogResult.OK Then
                 UserAktiviteAciklama1.Getir(Kod, teklifrefno, CInt(txtsirano.Text.Trim), modul)
             End If
         Catch ex As Exception
@@ -141,7 +141,7 @@ Partial Public Class FrmAktivite
     ''' Clears the fields that identify the saved activity and keeps the rest, so the next save
     ''' creates a copy.
     ''' </summary>
-    Private Sub btnFarkliKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKopyala.ItemClick
+    Private Sub btnKopyala_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKopyala.ItemClick
         Try
             teklifrefno = 0
             txtaktivetar.EditValue = Now

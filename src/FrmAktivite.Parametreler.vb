@@ -10,16 +10,16 @@ Partial Public Class FrmAktivite
             ' constants used below depend on it: 0 Telefon, 1 Ziyaret, 2 Not, 4 Close for
             ' "Kaybedildi", 5 connected for "Kazanıldı", 7 MailGiden. Inserting or reordering an
             ' image here changes the icon of every fixed item.
-            Dim alma As New DevExpress.Utils.ImageCollection()
-            alma.ImageSize = New System.Drawing.Size(24, 24)
-            alma.AddImage(My.Resources.Resources.Telefon24)
-            alma.AddImage(My.Resources.Resources.Ziyaret24)
-            alma.AddImage(My.Resources.Resources.Not24)
-            alma.AddImage(My.Resources.Resources.Mail24)
-            alma.AddImage(My.Resources.Resources.Close24)
-            alma.AddImage(My.Resources.Resources.connected24)
-            alma.AddImage(My.Resources.Resources.MailGelen24)
-            alma.AddImage(My.Resources.Resources.MailGiden24)
+            Dim resimler As New DevExpress.Utils.ImageCollection()
+            resimler.ImageSize = New System.Drawing.Size(24, 24)
+            resimler.AddImage(My.Resources.Resources.Telefon24)
+            resimler.AddImage(My.Resources.Resources.Ziyaret24)
+            resimler.AddImage(My.Resources.Resources.Not24)
+            resimler.AddImage(My.Resources.Resources.Mail24)
+            resimler.AddImage(My.Resources.Resources.Close24)
+            resimler.AddImage(My.Resources.Resources.connected24)
+            resimler.AddImage(My.Resources.Resources.MailGelen24)
+            resimler.AddImage(My.Resources.Resources.MailGiden24)
 
             ' The blank first entry has no image (-1) and an empty value, so the combo can show
             ' "no activity type".
@@ -78,11 +78,11 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
+                                    resimler.AddImage(img)
                                     ' The image was just appended, so its index is the last one.
                                     ' After the eight built-in icons, the first decoded type image
                                     ' gets 8, the next 9, and so on.
-                                    Code = alma.Images.Count - 1
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -131,8 +131,8 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
-                                    Code = alma.Images.Count - 1
+                                    resimler.AddImage(img)
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -190,8 +190,8 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
-                                    Code = alma.Images.Count - 1
+                                    resimler.AddImage(img)
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -240,8 +240,8 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
-                                    Code = alma.Images.Count - 1
+                                    resimler.AddImage(img)
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -342,8 +342,8 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
-                                    Code = alma.Images.Count - 1
+                                    resimler.AddImage(img)
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -388,8 +388,8 @@ Partial Public Class FrmAktivite
                             Try
                                 Using ms As New System.IO.MemoryStream(AktiviteTip.RESIM)
                                     Dim img As System.Drawing.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(ms))
-                                    alma.AddImage(img)
-                                    Code = alma.Images.Count - 1
+                                    resimler.AddImage(img)
+                                    Code = resimler.Images.Count - 1
                                 End Using
                             Catch ex As Exception
                                 Code = -1
@@ -410,8 +410,8 @@ Partial Public Class FrmAktivite
 
             ' The images are assigned only after every branch has appended its database icons. The
             ' indices stored in the items therefore point into the finished collection.
-            Me.secDurum.LargeImages = alma
-            txtAktiviteTipi.Properties.LargeImages = alma
+            Me.secDurum.LargeImages = resimler
+            txtAktiviteTipi.Properties.LargeImages = resimler
             ' secDurum gets the same item list as txtAktiviteTipi, including the blank first item.
             ' Both controls share one image collection, so the indices match in both.
             Me.secDurum.Items.AddRange(Me.txtAktiviteTipi.Properties.Items)

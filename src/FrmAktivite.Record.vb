@@ -9,7 +9,7 @@ Imports ObredexForms
 Partial Public Class FrmAktivite
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub frm_teklif_aktivite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAktivite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             EkipList()
             GridView1.OptionsView.ShowColumnHeaders = False
@@ -254,7 +254,7 @@ Partial Public Class FrmAktivite
 
         End Try
     End Sub
-    Private Sub ButtonEdit4_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtilgili.ButtonClick
+    Private Sub txtilgili_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtilgili.ButtonClick
         Try
             ' Button 0 picks users from a list, 2 removes the typed user, and 4 adds the typed
             ' codes.
@@ -659,7 +659,7 @@ Partial Public Class FrmAktivite
         End Try
     End Sub
 
-    Private Sub ımageComboBoxEdit1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtAktiviteTipi.SelectedIndexChanged
+    Private Sub txtAktiviteTipi_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtAktiviteTipi.SelectedIndexChanged
         ' Bekle is set before the Try, so any type change counts as an edit even if the code below
         ' throws.
         Bekle = True

@@ -35,15 +35,15 @@ Public Class FrmAktiviteKanban
 
     Private Sub txtGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtGroup.SelectedIndexChanged
         Try
-            Dim SecilenCaption As String = ""
-            For Each Renkharf As DevExpress.XtraGrid.Columns.GridColumn In TileView1.Columns
+            Dim SecilenAlan As String = ""
+            For Each Kolon As DevExpress.XtraGrid.Columns.GridColumn In TileView1.Columns
                 ' Matched by caption, so captions must stay unique; the first match wins.
-                If Renkharf.Caption = txtGroup.SelectedItem.ToString Then
-                    SecilenCaption = Renkharf.FieldName
+                If Kolon.Caption = txtGroup.SelectedItem.ToString Then
+                    SecilenAlan = Kolon.FieldName
                     Exit For
                 End If
             Next
-            TileView1.ColumnSet.GroupColumn = TileView1.Columns(SecilenCaption)
+            TileView1.ColumnSet.GroupColumn = TileView1.Columns(SecilenAlan)
         Catch ex As Exception
         End Try
     End Sub

@@ -126,7 +126,7 @@ WHERE [TEKACIKKOD]=@kod AND [TEKACIKREFNO]=@refno AND
         Try
 
             Dim RefNo As Integer = 0
-            Dim ModulAdi As String = ""
+            Dim CarKod As String = ""
             Dim Modul As Integer = 0
             Dim SiraNo As Integer = 0
             If XtraTabControl1.SelectedTabPage.Name = "XtraTabPage1" Then
@@ -136,25 +136,25 @@ WHERE [TEKACIKKOD]=@kod AND [TEKACIKREFNO]=@refno AND
                     ' These are strings assigned to Integer variables. A non-numeric or null cell
                     ' throws, and the empty Catch then leaves the screen unchanged.
                     RefNo = GridView1.GetFocusedRowCellValue("TEKAKTREFNO").ToString.Trim
-                    ModulAdi = GridView1.GetFocusedRowCellValue("CARKOD").ToString.Trim
+                    CarKod = GridView1.GetFocusedRowCellValue("CARKOD").ToString.Trim
                     Modul = GridView1.GetFocusedRowCellValue("TEKAKTMODUL").ToString.Trim
                     SiraNo = GridView1.GetFocusedRowCellValue("TEKAKTSIRANO").ToString.Trim
                     ' The account code (CARKOD) is passed only when there is no reference number,
                     ' so that record is identified by the account instead.
-                    Dim AkitviteKayit As New FrmAktivite(RefNo, If(RefNo = 0, ModulAdi, ""), Modul)
-                    AkitviteKayit.Eski_teklifduz_activite(Modul, RefNo, SiraNo, If(RefNo = 0, ModulAdi, ""))
-                    AkitviteKayit.Show()
+                    Dim AktiviteKayit As New FrmAktivite(RefNo, If(RefNo = 0, CarKod, ""), Modul)
+                    AktiviteKayit.Eski_teklifduz_activite(Modul, RefNo, SiraNo, If(RefNo = 0, CarKod, ""))
+                    AktiviteKayit.Show()
                 End If
             Else
                 If GridView2.FocusedRowHandle >= 0 Then
                     RefNo = GridView2.GetFocusedRowCellValue("TEKAKTREFNO").ToString.Trim
-                    ModulAdi = GridView2.GetFocusedRowCellValue("CARKOD").ToString.Trim
+                    CarKod = GridView2.GetFocusedRowCellValue("CARKOD").ToString.Trim
                     Modul = GridView2.GetFocusedRowCellValue("TEKAKTMODUL").ToString.Trim
                     SiraNo = GridView2.GetFocusedRowCellValue("TEKAKTSIRANO").ToString.Trim
-                    Dim AkitviteKayit As New FrmAktivite(RefNo, If(RefNo = 0, ModulAdi, ""), Modul)
-                    AkitviteKayit.Eski_teklifduz_activite(Modul, RefNo, SiraNo, If(RefNo = 0, ModulAdi, ""))
-                    AkitviteKayit.Show()
-                    AkitviteKayit.Activate()
+                    Dim AktiviteKayit As New FrmAktivite(RefNo, If(RefNo = 0, CarKod, ""), Modul)
+                    AktiviteKayit.Eski_teklifduz_activite(Modul, RefNo, SiraNo, If(RefNo = 0, CarKod, ""))
+                    AktiviteKayit.Show()
+                    AktiviteKayit.Activate()
                 End If
             End If
 

@@ -50,7 +50,7 @@ Partial Public Class FrmAktivitePano
         End Try
     End Sub
 
-    Private Sub Frm_aktivete_pano_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmAktivitePano_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Try
             Me.Dispose()
@@ -143,22 +143,22 @@ Partial Public Class FrmAktivitePano
                 ' The key is the trimmed cell text and must match AktiviteTipResimleri keys
                 ' exactly. Unknown types draw text only.
                 If AktiviteTipResimleri.ContainsKey(aktiviteTipDurumu) Then
-                    Dim byInageD = AktiviteTipResimleri(aktiviteTipDurumu)
-                    If byInageD IsNot Nothing AndAlso byInageD.Length > 0 Then
-                        Using kaynakStream As New IO.MemoryStream(byInageD)
-                            Dim imageFromResources As Image = Image.FromStream(kaynakStream)
+                    Dim resim = AktiviteTipResimleri(aktiviteTipDurumu)
+                    If resim IsNot Nothing AndAlso resim.Length > 0 Then
+                        Using kaynakStream As New IO.MemoryStream(resim)
+                            Dim kaynakResim As Image = Image.FromStream(kaynakStream)
                             ' The stored image is decoded on every paint and scaled to 16x16
                             ' whatever its original size.
                             Using bmp As New Bitmap(16, 16)
                                 Using graph = Graphics.FromImage(bmp)
-                                    graph.DrawImage(imageFromResources, 0, 0, 16, 16)
+                                    graph.DrawImage(kaynakResim, 0, 0, 16, 16)
 
                                 End Using
 
                                 e.Cache.DrawImage(bmp, e.Bounds.Location)
 
                             End Using
-                            imageFromResources.Dispose()
+                            kaynakResim.Dispose()
                         End Using
                     End If
 
@@ -183,9 +183,9 @@ Partial Public Class FrmAktivitePano
             lst = tmpAktivite.GetAktiviteTip
             For Each itx In lst
                 If Not AktiviteTipResimleri.ContainsKey(itx.ACIKLAMA) Then
-                    Dim aktInge As Byte() = tmpAktivite.GetAktiviteTipResim(itx.ACIKLAMA)
-                    If aktInge IsNot Nothing Then
-                        AktiviteTipResimleri.Add(itx.ACIKLAMA, aktInge)
+                    Dim resim As Byte() = tmpAktivite.GetAktiviteTipResim(itx.ACIKLAMA)
+                    If resim IsNot Nothing Then
+                        AktiviteTipResimleri.Add(itx.ACIKLAMA, resim)
                     End If
                 End If
             Next
@@ -221,10 +221,10 @@ Partial Public Class FrmAktivitePano
             Else
                 tmpKod = Me.GridView2.GetFocusedRowCellValue("TEKAKTKOD").ToString.Trim
             End If
-            Dim fmr As New FrmAktivite(0, tmpKod, Obredex.Enums.Moduller.Cari)
-            fmr.Yeni_teklifduz_activite()
+            Dim frm As New FrmAktivite(0, tmpKod, Obredex.Enums.Moduller.Cari)
+            frm.Yeni_teklifduz_activite()
             ' This form is shown non-modally, so this form keeps working while it is open.
-            fmr.Show()
+            frm.Show()
 
         Catch ex As Exception
             Msg.Hata(ex)
@@ -286,9 +286,9 @@ Partial Public Class FrmAktivitePano
                 tekkod = Me.GridView1.GetFocusedRowCellValue("TEKAKTKOD").ToString.Trim
                 tekModul = Me.GridView1.GetFocusedRowCellValue("TEKAKTMODUL").ToString.Trim
                 Sirano = Me.GridView1.GetFocusedRowCellValue("TEKAKTSIRANO").ToString.Trim
-                Dim fmx As New FrmAktiviteAciklama(tekkod, tekrefno, tekModul, Sirano)
-                fmx.yeni()
-                If fmx.ShowDialog() = DialogResult.OK Then
+                Dim frm As New FrmAktiviteAciklama(tekkod, tekrefno, tekModul, Sirano)
+                frm.yeni()
+                If frm.ShowDialog() = DialogResult.OK Then
                     ListAciklama(tekkod, tekrefno, Sirano, tekModul)
                 End If
             End If
@@ -322,7 +322,7 @@ Partial Public Class FrmAktivitePano
         End Try
     End Sub
 
-    Private Async Sub frm_aktivete_pano_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Async Sub FrmAktivitePano_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             GridColumn25.ColumnEdit = Me.secKulKod
             GridColumn26.ColumnEdit = Me.secKulKod

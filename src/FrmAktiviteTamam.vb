@@ -36,7 +36,7 @@ Public Class FrmAktiviteTamam
         Me.Close()
     End Sub
 
-    Private Sub frm_aktivite_tamam_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmAktiviteTamam_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' The prompt appears only while Bekle marks unsaved input.
             If Bekle = True Then
@@ -132,7 +132,7 @@ Public Class FrmAktiviteTamam
         End Try
     End Sub
 
-    Private Sub frm_aktivite_tamam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAktiviteTamam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             ' Clears the designer placeholder text so nothing stale shows when no row matches.

@@ -88,7 +88,7 @@ Public Class FrmGorevEkle
         End Try
     End Sub
 
-    Private Sub frm_gorev_ekle_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmGorevEkle_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If bekle = True Then
                 If Msg.Sor("Ekrandaki Bilgi Kayıt Edilmemiş." & vbNewLine &
@@ -456,7 +456,7 @@ GROUP BY EKIPACIKLAMA,EKIPFISID ORDER BY EKIPACIKLAMA"
         End Try
     End Sub
 
-    Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView2.CellValueChanged
+    Private Sub GridView2_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView2.CellValueChanged
         Try
             bekle = True
 
@@ -464,7 +464,7 @@ GROUP BY EKIPACIKLAMA,EKIPFISID ORDER BY EKIPACIKLAMA"
         End Try
     End Sub
 
-    Private Sub GridView1_RowDeleted(sender As Object, e As DevExpress.Data.RowDeletedEventArgs) Handles GridView2.RowDeleted
+    Private Sub GridView2_RowDeleted(sender As Object, e As DevExpress.Data.RowDeletedEventArgs) Handles GridView2.RowDeleted
         Try
             bekle = True
 

@@ -11,7 +11,7 @@ Public Class FrmGorevTamam
         InitializeComponent()
         id = fid
     End Sub
-    Private Sub frm_gorev_tamam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmGorevTamam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Baglanti is one field shared by Load and Save, and Open throws on an already open
             ' connection.
@@ -124,7 +124,7 @@ Public Class FrmGorevTamam
     ''' <summary>
     ''' The form disposes itself on close, so an instance cannot be shown again.
     ''' </summary>
-    Private Sub Frm_gorev_tamam_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmGorevTamam_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             Me.Dispose()
         Catch ex As Exception

@@ -38,7 +38,7 @@ Public Class FrmListGorev
         End Try
     End Sub
 
-    Private Sub frm_gorev_list_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmListGorev_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             liste()
 
@@ -290,7 +290,7 @@ Public Class FrmListGorev
         End Try
 
     End Sub
-    Private Sub Frm_gorev_list_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmListGorev_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             Me.Dispose()
         Catch ex As Exception

@@ -7,7 +7,7 @@ Public Class FrmListKullaniciGirisCikis
     Dim con As New Obredex.Convert
     Dim Yetki As New Obredex.Yetki.Controls(Islemler.KulInfo.KULYETKIKOD, Islemler.Command)
 
-    Private Sub FrmKullaniciGirisCikis_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmListKullaniciGirisCikis_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' Bu ayın ilk gunu
             Dim dtIlk As New DateTime(Now.Year, Now.Month, 1)

@@ -180,7 +180,7 @@ Partial Public Class FrmTanAktiviteTip
 
 
 
-    Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
+    Private Sub btnYeni_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
             If Bekle = True Then
                 ' The question is asked only when there are unsaved edits. OK discards them.
@@ -195,7 +195,7 @@ Partial Public Class FrmTanAktiviteTip
         End Try
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
             If txtId.Text.Trim = "" Or txtId.Text.Trim = "0" Then
                 Msg.Mesaj("Silinecek Kayıt Bulunamadı ...", True)

@@ -16,31 +16,30 @@ Public Class UserAktiviteAciklama
     End Sub
     Private Sub GridControl3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl3.DoubleClick
         Try
-            Dim yazid As Integer = 0
-            Dim kod As String = ""
             Dim yrefno As Integer = 0
+            Dim kod As String = ""
+            Dim ysirano As Integer = 0
             Dim ymodul As Integer = 0
             Dim yid As Integer = 0
-            Dim YazOznot As String = ""
+            Dim ykulkod As String = ""
 
             If itemsView1.FocusedRowHandle < 0 Then Exit Sub
             yid = CType(itemsView1.GetFocusedRowCellValue("TEKACIKID").ToString.Trim, Integer)
-            yazid = CType(itemsView1.GetFocusedRowCellValue("TEKACIKREFNO").ToString.Trim, Integer)
+            yrefno = CType(itemsView1.GetFocusedRowCellValue("TEKACIKREFNO").ToString.Trim, Integer)
             kod = itemsView1.GetFocusedRowCellValue("TEKACIKKOD").ToString.Trim
             ymodul = CType(itemsView1.GetFocusedRowCellValue("TEKACIKMODUL").ToString.Trim, Integer)
-            yrefno = CType(itemsView1.GetFocusedRowCellValue("TEKACIKSIRANO").ToString.Trim, Integer)
-            YazOznot = itemsView1.GetFocusedRowCellValue("TEKACIKKULKOD").ToString.Trim
+            ysirano = CType(itemsView1.GetFocusedRowCellValue("TEKACIKSIRANO").ToString.Trim, Integer)
+            ykulkod = itemsView1.GetFocusedRowCellValue("TEKACIKKULKOD").ToString.Trim
 
             ' Only the comment's author may edit it: the row's TEKACIKKULKOD must equal the
             ' current user code, otherwise a message is shown and no form opens.
-            If YazOznot <> Islemler.KulKod Then msg.Mesaj("Yorum Size Ait Değildir ...", True) : Exit Sub
+            If ykulkod <> Islemler.KulKod Then msg.Mesaj("Yorum Size Ait Değildir ...", True) : Exit Sub
 
-            Dim fr As New FrmAktiviteAciklama(kod, yazid, ymodul, yrefno)
+            Dim fr As New FrmAktiviteAciklama(kod, yrefno, ymodul, ysirano)
             fr.Getir(yid)
             If fr.ShowDialog = DialogResult.OK Then
-                ' Getir takes (Kod, RefNo, SiraNo, Modul), so the TEKACIKSIRANO value goes third.
                 ' The list reloads only when the dialog returns OK.
-                Getir(kod, yazid, yrefno, ymodul)
+                Getir(kod, yrefno, ysirano, ymodul)
             End If
         Catch ex As Exception
             msg.Hata(ex)

@@ -21,12 +21,12 @@ Public Class userAktiviteList
     ''' </summary>
     Public Sub Getir(ByVal refno As Integer, ByVal sirano As Integer, ByVal kod As String, ByVal modul As Integer)
 
-        Dim Kom As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
+        Dim Con As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
         Try
-            If Kom.State = ConnectionState.Open Then Kom.Close()
-            Kom.Open()
+            If Con.State = ConnectionState.Open Then Con.Close()
+            Con.Open()
             Dim cmd As New SqlClient.SqlCommand()
-            cmd.Connection = Kom
+            cmd.Connection = Con
             cmd.CommandText = "select * FROM TEKAKTILG " & vbCrLf & _
                               "WHERE TEKAKTILGMODUL=@modul AND TEKAKTILGREFNO=@refno AND TEKAKTILGKOD=@kod AND TEKAKTILGSIRANO=@sirano"
             cmd.Parameters.AddWithValue("@modul", CStr(modul))
@@ -39,12 +39,12 @@ Public Class userAktiviteList
             Dim dt As New DataTable
             da.Fill(dt)
             Me.GridControl1.DataSource = dt
-            If Kom.State = ConnectionState.Open Then Kom.Close()
+            If Con.State = ConnectionState.Open Then Con.Close()
 
 
 
         Catch ex As Exception
-            If Kom.State = ConnectionState.Open Then Kom.Close()
+            If Con.State = ConnectionState.Open Then Con.Close()
             msg.Hata(ex)
         End Try
     End Sub

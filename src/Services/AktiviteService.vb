@@ -26,13 +26,13 @@ Public NotInheritable Class AktiviteService
             Function(baglanti)
                 ' Module codes that match none of the four parameters get an empty AKTTIP.
                 Const sql As String =
-                    "SELECT CASE WHEN TEKAKTMODUL=@Teklif THEN 'Teklif' WHEN TEKAKTMODUL=@SatinAlma THEN 'Müşteri Adayı' WHEN TEKAKTMODUL=@Servis THEN 'Servis' WHEN TEKAKTMODUL=@Cari THEN 'Müşteri' ELSE '' END AS AKTTIP, TEKAKTDURUMU,TEKAKTTAMAM,TEKAKTTAR,TEKAKTNOT,TEKAKTHATIRLAT,TEKAKTHATTAR,TEKAKTHATNOT,* FROM (" &
+                    "SELECT CASE WHEN TEKAKTMODUL=@Teklif THEN 'Teklif' WHEN TEKAKTMODUL=@MusteriAdayi THEN 'Müşteri Adayı' WHEN TEKAKTMODUL=@Servis THEN 'Servis' WHEN TEKAKTMODUL=@Cari THEN 'Müşteri' ELSE '' END AS AKTTIP, TEKAKTDURUMU,TEKAKTTAMAM,TEKAKTTAR,TEKAKTNOT,TEKAKTHATIRLAT,TEKAKTHATTAR,TEKAKTHATNOT,* FROM (" &
                     "SELECT ISNULL((SELECT TOP 1 TEKAKTILGSATKOD FROM TEKAKTILG WHERE TEKAKTILGKOD=TEKAKTKOD AND TEKAKTILGREFNO=TEKAKTREFNO AND TEKAKTILGSIRANO=TEKAKTSIRANO AND TEKAKTILGSATKOD<>@KullaniciKodu),'') AS ATANAN,* FROM TEKAKT WHERE TEKAKTEKLEYEN=@KullaniciKodu AND TEKAKTTAMAM=@Tamamlandi" &
                     ") SS WHERE ATANAN<>''"
 
                 Dim komut As New SqlCommand(sql, baglanti)
                 komut.Parameters.Add("@Teklif", SqlDbType.Int).Value = Moduller.Teklif
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
+                komut.Parameters.Add("@MusteriAdayi", SqlDbType.Int).Value = Moduller.Musteri_Adayi
                 komut.Parameters.Add("@Servis", SqlDbType.Int).Value = Moduller.Servis
                 komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
                 komut.Parameters.Add("@KullaniciKodu", SqlDbType.VarChar, 40).Value = kullaniciKodu
@@ -67,11 +67,11 @@ Public NotInheritable Class AktiviteService
         ' faulting the returned task.
         Dim guvenliMasterName As String = GuvenliSqlAdi(masterName)
         Dim sql As String =
-            "SELECT *, CASE TEKAKTMODUL WHEN @Cari THEN (SELECT TOP 1 CARUNVAN FROM CARKART WHERE CARKOD=TEKAKTKOD) WHEN @SatinAlma THEN (SELECT TOP 1 SATUNVAN FROM SATKART WHERE SATKOD=TEKAKTKOD) END CARUNVAN, " &
+            "SELECT *, CASE TEKAKTMODUL WHEN @Cari THEN (SELECT TOP 1 CARUNVAN FROM CARKART WHERE CARKOD=TEKAKTKOD) WHEN @MusteriAdayi THEN (SELECT TOP 1 SATUNVAN FROM SATKART WHERE SATKOD=TEKAKTKOD) END CARUNVAN, " &
             "(SELECT KULADI FROM " & guvenliMasterName & "..TKULDETAY WHERE KULKOD=TEKAKTILG.TEKAKTILGSATKOD COLLATE Turkish_CI_AS) ILGILI, " &
             "(SELECT KULADI FROM " & guvenliMasterName & "..TKULDETAY WHERE KULKOD=TEKAKTGUNCELLEYEN COLLATE Turkish_CI_AS) GUNCELLEYEN " &
             "FROM TEKAKT WITH(NOLOCK),TEKAKTILG WHERE TEKAKTKOD=TEKAKTILGKOD AND TEKAKTMODUL=TEKAKTILGMODUL AND TEKAKTREFNO=TEKAKTILGREFNO AND TEKAKTSIRANO=TEKAKTILGSIRANO " &
-            "AND TEKAKTTAMAM=@Tamamlandi AND TEKAKTMODUL IN (@Cari,@SatinAlma) " &
+            "AND TEKAKTTAMAM=@Tamamlandi AND TEKAKTMODUL IN (@Cari,@MusteriAdayi) " &
             "AND CAST(" & tarihKolonu & " AS DATE) BETWEEN @IlkTarih AND @SonTarih " &
             "AND TEKAKTILGSATKOD LIKE @KullaniciFiltresi " &
             "ORDER BY TEKAKTTAMAM"
@@ -80,7 +80,7 @@ Public NotInheritable Class AktiviteService
             Function(baglanti)
                 Dim komut As New SqlCommand(sql, baglanti)
                 komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
+                komut.Parameters.Add("@MusteriAdayi", SqlDbType.Int).Value = Moduller.Musteri_Adayi
                 komut.Parameters.Add("@Tamamlandi", SqlDbType.Bit).Value = tamamlandi
                 ' The time part is dropped and the column is cast to DATE, so both end days are
                 ' included in full.
@@ -116,7 +116,7 @@ Public NotInheritable Class AktiviteService
         Dim kimlikFiltresi As String = If(tumunuGorebilir, "TEKAKTEKLEYEN=TEKAKTILGSATKOD", "TEKAKTILGSATKOD=@KullaniciKodu")
         Dim sql As String =
             "SELECT 'OBREDEX MAKINE' AS SIRKET,*, CASE TEKAKTMODUL WHEN @Cari THEN " &
-            "(SELECT CARUNVAN FROM CARKART WITH(NOLOCK) WHERE CARKOD=TEKAKTKOD) WHEN @SatinAlma THEN " &
+            "(SELECT CARUNVAN FROM CARKART WITH(NOLOCK) WHERE CARKOD=TEKAKTKOD) WHEN @MusteriAdayi THEN " &
             "(SELECT SATUNVAN FROM SATKART WITH(NOLOCK) WHERE SATKOD=TEKAKTKOD) ELSE " &
             "(SELECT TEKFISCARUNVAN FROM " & guvenliTeklifTablosu & " WITH(NOLOCK) WHERE TEKFISID=TEKAKTREFNO) END CARUNVAN " &
             "FROM TEKAKT T1 WITH(NOLOCK) " &
@@ -130,7 +130,7 @@ Public NotInheritable Class AktiviteService
             Function(baglanti)
                 Dim komut As New SqlCommand(sql, baglanti)
                 komut.Parameters.Add("@Cari", SqlDbType.Int).Value = Moduller.Cari
-                komut.Parameters.Add("@SatinAlma", SqlDbType.Int).Value = Moduller.Musteri_Adayi
+                komut.Parameters.Add("@MusteriAdayi", SqlDbType.Int).Value = Moduller.Musteri_Adayi
                 komut.Parameters.Add("@IlkTarih", SqlDbType.Date).Value = ilkTarih.Date
                 komut.Parameters.Add("@SonTarih", SqlDbType.Date).Value = sonTarih.Date
                 ' The parameter is added only when the filter text refers to it.
