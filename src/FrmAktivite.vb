@@ -70,23 +70,11 @@ Partial Public Class FrmAktivite
     Friend WithEvents lblActivityTeam As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblActivityPerson As DevExpress.XtraEditors.LabelControl
 
-    ''' <summary>
-    ''' A class-level Dim is Private, the same as the Private declarations around it, and an Integer
-    ''' field starts at 0 until it is assigned.
-    ''' </summary>
     Dim teklifrefno As Integer
-    ''' <summary>
-    ''' These Boolean fields start as False on every new form instance, so each flag reads as
-    ''' cleared until code sets it.
-    ''' </summary>
     Private workspaceReady As Boolean
     Private updatingWorkspace As Boolean
     Private detailsInMainTabs As Boolean
     Private descriptionExpanded As Boolean
-    ''' <summary>
-    ''' These design-height fields start at 0, so any size worked out from them before they are set
-    ''' uses 0 as its base.
-    ''' </summary>
     Private reminderDesignHeight As Integer
     Private offerDesignHeight As Integer
     Private editorDesignMinimumHeight As Integer
@@ -99,10 +87,6 @@ Partial Public Class FrmAktivite
     ''' </summary>
     Private activityHistoryLoaded As Boolean
     Private activityHistoryLoading As Boolean
-    ''' <summary>
-    ''' activityDocumentPath and Kod are String fields that start as Nothing, not as an empty
-    ''' string, so String methods called on them before assignment throw.
-    ''' </summary>
     Private activityDocumentPath As String
     Private activityDocumentsLoaded As Boolean
     Private activityDocumentsLoading As Boolean

@@ -23,27 +23,15 @@ Partial Public Class FrmAktivitePano
     Friend WithEvents btnlist As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents txttar2 As DevExpress.XtraEditors.DateEdit
     Friend WithEvents txttar As DevExpress.XtraEditors.DateEdit
-    ''' <summary>
-    ''' This is a repository item, not a control placed on the form. It is an editor template
-    ''' assigned to grid columns or bar edit items, and each cell or item that uses it gets its own
-    ''' in-place editor.
-    ''' </summary>
     Friend WithEvents secKulKod As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
     Friend WithEvents BarButtonItem17 As DevExpress.XtraBars.BarButtonItem
-    ''' <summary>
-    ''' This is also a repository item, attached wherever a cell needs a multi-line memo editor.
-    ''' </summary>
     Friend WithEvents RepositoryItemMemoEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
     Friend WithEvents btnAktivite As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents GridColumn34 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents SplitContainerCrm As DevExpress.XtraEditors.SplitContainerControl
-    ''' <summary>
-    ''' This is a custom user control created by the designer. It must keep a parameterless
-    ''' constructor, or the form will no longer open in design view.
-    ''' </summary>
     Friend WithEvents UserAktiviteAciklama1 As UserAktiviteAciklama
     Friend WithEvents SplitContainerControl4 As DevExpress.XtraEditors.SplitContainerControl
     Friend WithEvents UserAktiviteAciklama2 As UserAktiviteAciklama
@@ -61,17 +49,9 @@ Partial Public Class FrmAktivitePano
     Friend WithEvents GridColumn41 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn42 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn43 As DevExpress.XtraGrid.Columns.GridColumn
-    ''' <summary>
-    ''' This identifier is spelled with a dotless ı, so any code that refers to it must use that
-    ''' exact character. An ASCII i names a different identifier and will not resolve.
-    ''' </summary>
     Friend WithEvents chkIlgılıGoster As DevExpress.XtraBars.BarCheckItem
 
     #Region "ALANLAR"
-    ''' <summary>
-    ''' Boolean fields default to False, so this flag starts cleared and reads as not loading until
-    ''' code sets it.
-    ''' </summary>
     Private Yukleniyor As Boolean
 #End Region
 

@@ -1,6 +1,6 @@
 -- ZalmeRix: T-SQL schema of the three databases the program reaches (run by the SQL Server stand-in on a
--- new data folder; sqlcmd style, GO ends a batch). Columns as the code reads and writes them (see
--- shared/gaps/db.md). Money and quantity columns are FLOAT.
+-- new data folder; sqlcmd style, GO ends a batch). Columns as the code reads and writes them. Money
+-- and quantity columns are FLOAT.
 
 CREATE DATABASE ETA_TFONMAKINE_2024;   -- the connection's own database (Initial Catalog)
 CREATE DATABASE ETA_MASTERTLF;         -- Islemler.MasterName
@@ -369,7 +369,7 @@ CREATE TABLE TMOBKULGCKONT (
 );
 GO
 
--- One table under two names (DESIGN.md decisions): FrmGorevTamam uses GOREV/GOREVILG, comments are
+-- One table under two names: FrmGorevTamam uses GOREV/GOREVILG, comments are
 -- written to ETA_TFONTECH_2023..TEKAKTACIK and listed from this database.
 CREATE SYNONYM GOREV FOR TGOREV;
 CREATE SYNONYM GOREVILG FOR TGOREVILG;
