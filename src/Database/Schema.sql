@@ -16,7 +16,7 @@ GO
 CREATE TABLE TKULDETAY (
     KULKOD          VARCHAR(40),        -- user code (logical key)
     KULADI          VARCHAR(80),        -- display name
-    KULDEPARTMAN    VARCHAR(40),        -- FrmAktivite.Record.vb:55, FrmAktivitePano.Completed.vb:32
+    KULDEPARTMAN    VARCHAR(40),        -- FrmAktivite.Record.vb:55, FrmAktivitePano.Completed.vb:33
     KULACIKLAMA1    VARCHAR(40),        -- implied (KulInfo.KULACIKLAMA1 = "1" => sees all)
     KULYETKIKOD     INT,                -- implied (KulInfo.KULYETKIKOD)
     KULYONETICI     INT                 -- implied (KulInfo.KULYONETICI)
@@ -313,7 +313,7 @@ CREATE TABLE KIMLIKLER (
     KIMMERNISNO         VARCHAR(40)
 );
 
-CREATE TABLE TBLCASABIT (               -- only when Uygulama = Casablanca (FrmAktivite.Parametreler.vb:272)
+CREATE TABLE TBLCASABIT (               -- only when Uygulama = Casablanca (FrmAktivite.Parametreler.vb:270)
     CARI_KOD            VARCHAR(35),
     CARI_ISIM           VARCHAR(100)
 );
