@@ -24,7 +24,7 @@ Partial Public Class FrmAktivitePano
     Public Sub New()
         InitializeComponent()
         ' The lookup stores KULKOD and shows KULADI, so grid cells keep codes but display names.
-        secKulKod.DataSource = Islemler.dtKullanicilar
+        secKulKod.DataSource = Islemler.DtKullanicilar
         secKulKod.ValueMember = "KULKOD"
         secKulKod.DisplayMember = "KULADI"
 

@@ -87,7 +87,7 @@ Public Class FrmGorevTamam
             ' The note is checked only after the assignment check. A note of only spaces counts as
             ' empty.
             If txttamam.Text.Trim = "" Then
-                msg.Mesaj("Lütfen Tamamlamamsg.mesajı Giriniz ...", True)
+                Msg.Mesaj("Lütfen Tamamlamamsg.mesajı Giriniz ...", True)
                 If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                 Exit Sub
             End If

@@ -215,7 +215,7 @@ Public Class FrmListKullaniciGirisCikis
 
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Only the first returned user is taken.
-                txtKulKod.Text = frm.Result(0).Kulkod
+                txtKulKod.Text = frm.Result(0).KulKod
             End If
         Catch ex As Exception
 

@@ -27,7 +27,7 @@ Public Class FrmTanGirisCikisKayit
         Try
             Dim frm As New ObredexForms.FrmListKullanici(True)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                txtKulKod.Text = frm.Result(0).Kulkod
+                txtKulKod.Text = frm.Result(0).KulKod
                 txtKulAd.Text = KullaniciAdi(txtKulKod.Text.Trim)
             End If
         Catch ex As Exception
